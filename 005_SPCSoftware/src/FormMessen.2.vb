@@ -1,0 +1,4 @@
+Partial Public Class FormMessen
+    Inherits System.Windows.Forms.Form
+
+End Class

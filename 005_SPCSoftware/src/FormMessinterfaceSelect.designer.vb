@@ -1,0 +1,51 @@
+Partial Class FormMessinterfaceSelect
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents TxtSend15 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtSend14 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtSend13 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtSend12 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtSend11 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtSend10 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtSend9 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtSend8 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtSend7 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtSend6 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtIdent16 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtIdent15 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtIdent14 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtIdent13 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtIdent12 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtIdent11 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtIdent10 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtIdent9 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtIdent8 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtIdent7 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtIdent6 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtIdent5 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtIdent4 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtIdent3 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtIdent2 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtIdent1 As System.Windows.Forms.TextBox
+    Friend WithEvents LblIdent16 As System.Windows.Forms.Label
+    Friend WithEvents LblIdent15 As System.Windows.Forms.Label
+    Friend WithEvents LblIdent14 As System.Windows.Forms.Label
+    Friend WithEvents LblIdent13 As System.Windows.Forms.Label
+    Friend WithEvents LblIdent12 As System.Windows.Forms.Label
+    Friend WithEvents LblIdent11 As System.Windows.Forms.Label
+    Friend WithEvents LblIdent10 As System.Windows.Forms.Label
+    Friend WithEvents LblIdent9 As System.Windows.Forms.Label
+    Friend WithEvents LblIdent8 As System.Windows.Forms.Label
+    Friend WithEvents LblIdent7 As System.Windows.Forms.Label
+    Friend WithEvents LblIdent6 As System.Windows.Forms.Label
+    Friend WithEvents LblIdent5 As System.Windows.Forms.Label
+    Friend WithEvents LblIdent4 As System.Windows.Forms.Label
+    Friend WithEvents LblIdent3 As System.Windows.Forms.Label
+    Friend WithEvents LblIdent2 As System.Windows.Forms.Label
+    Friend WithEvents LblIdent1 As System.Windows.Forms.Label
+    Friend WithEvents LblKanalEmpfang As System.Windows.Forms.Label
+    Friend WithEvents TxtInit16 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtInit15 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtInit14 As System.Windows.Forms.TextBox
+    Friend WithEvents TxtInit13 As System.Windows.Forms.TextBox
+End Class

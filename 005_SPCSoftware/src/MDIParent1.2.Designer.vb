@@ -1,0 +1,50 @@
+Partial Class MDIParent1
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents mnuHelpMenuITEM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolTip As System.Windows.Forms.ToolTip
+    Friend WithEvents WakeupScreen As System.Windows.Forms.ToolStrip
+    Friend WithEvents MenuStrip As System.Windows.Forms.MenuStrip
+    Friend WithEvents mnuMessenITEM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAllgDatenITEM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuKundendatenITEM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSpracheITEM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuDeutschITEM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEnglischITEM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFranzITEM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuSpanischITEM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator3 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuMessinterfaceITEM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator4 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuAdminCodewortITEM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuUserCodewortITEM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPPITEM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPPneuITEM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator5 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuPPverwaltenITEM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripSeparator6 As System.Windows.Forms.ToolStripSeparator
+    Friend WithEvents mnuPPbearbeitenITEM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuPPwaehlenITEM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuStandardmodusITEM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuExpertenmodusITEM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAllgPPDatenITEM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAllgStatDatenITEM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuFormulardatenITEM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuMerkmalITEM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuVerknITEM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuLoeStat As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuAuswertenITEM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuEinzelwerteITEM As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents mnuRegelkarte As System.Windows.Forms.ToolStripMenuItem
+    Friend WithEvents ToolStripButton1 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton2 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton3 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton4 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton5 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton6 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton7 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton8 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton9 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton10 As System.Windows.Forms.ToolStripButton
+    Friend WithEvents ToolStripButton11 As System.Windows.Forms.ToolStripButton
+End Class
