@@ -3,11 +3,9 @@ Option Explicit On
 
 Imports System.Runtime.InteropServices
 ''' <summary>
-''' ComClass builds the COM class, interface and events interface from these three GUIDs, and
-''' ClassInterfaceType.None stops a second automatic class interface from being generated.
+''' ComClass builds the COM class, interface and events interface from these three GUIDs.
 ''' </summary>
-<ComClass(SPC_Sprach_DLL.ClassId, SPC_Sprach_DLL.InterfaceId, SPC_Sprach_DLL.EventsId), _
-ClassInterface(ClassInterfaceType.None)> _
+<ComClass(SPC_Sprach_DLL.ClassId, SPC_Sprach_DLL.InterfaceId, SPC_Sprach_DLL.EventsId)> _
 Public Class SPC_Sprach_DLL
 #Region "COM GUIDs"
     ' These  GUIDs provide the COM identity for this class 
