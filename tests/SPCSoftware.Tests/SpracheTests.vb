@@ -8,7 +8,8 @@ Public Class SpracheTests
         deutsch.IniDLL()
         Dim sprachen As New Dictionary(Of String, Object) From {
             {"IT", New SPC_DLL2_IT.SPC_Sprach_DLL}, {"DK", New SPC_DLL2_DK.SPC_Sprach_DLL},
-            {"ES", New SPC_DLL2_ES.SPC_Sprach_DLL}}
+            {"ES", New SPC_DLL2_ES.SPC_Sprach_DLL}, {"GB", New SPC_DLL2_GB.SPC_Sprach_DLL},
+            {"FR", New SPC_DLL2_FR.SPC_Sprach_DLL}}
         Dim nummern = Enumerable.Range(0, deutsch.Texte.Length).Where(Function(n) deutsch.Texte(n) IsNot Nothing).ToList()
         Assert.True(nummern.Count > 400)
         For Each sprache In sprachen
