@@ -188,7 +188,8 @@ Public Class FormAllgPPDaten
         Dim Ports As String() = New String() {}
         Dim lngi As Integer
 
-        Ports = System.IO.Ports.SerialPort.GetPortNames
+        ' Only "COM" names can be addressed by their number (Mono on Linux also lists /dev/tty* paths).
+        Ports = Array.FindAll(System.IO.Ports.SerialPort.GetPortNames, Function(p) p.StartsWith("COM"))
         If Ports.Length > 0 Then
             For lngi = 0 To Ports.Length - 1
                 ' Names are assumed to be "COM" followed by digits, or CInt throws. Single-digit
@@ -280,7 +281,7 @@ Public Class FormAllgPPDaten
         ComboBoxDiscriptorwahl.Items.Clear()
 
         For Each File In My.Computer.FileSystem.GetFiles(Descriptorpath)
-            liPos = InStrRev(File, "\")
+            liPos = InStrRev(File.Replace("/", "\"), "\")
             ' Drops the folder and the last four characters, so "abc.dcp" is listed as "abc". This
             ' assumes a three-letter extension.
             Ausdruck = Mid$(File, liPos + 1, Len(File) - liPos - 4)

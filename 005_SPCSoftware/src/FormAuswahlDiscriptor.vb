@@ -27,7 +27,7 @@ Public Class FormAuswahlDiscriptor
 
         For Each foundFile As String In My.Computer.FileSystem.GetFiles(Descriptorpath) 'Read Path
             'get discriptor name
-            n = InStrRev(foundFile, "\", -1)
+            n = InStrRev(foundFile.Replace("/", "\"), "\", -1)
             ' Takes the part after the last backslash and drops the last four characters, the dot
             ' and a three-letter extension. For "C:\D\abc.ini", n = 5 and Mid(s, 6, 12 - 5 - 4)
             ' gives "abc".
@@ -57,7 +57,7 @@ Public Class FormAuswahlDiscriptor
 
         For Each foundFile As String In My.Computer.FileSystem.GetFiles(Descriptorpath) 'Read Path
             'get discriptor name
-            n = InStrRev(foundFile, "\", -1)
+            n = InStrRev(foundFile.Replace("/", "\"), "\", -1)
             DiscriptorName = Mid(foundFile, n + 1, Len(foundFile) - n - 4)
 
             If ComboBoxArtikel.Text <> "" Then
@@ -144,7 +144,7 @@ Public Class FormAuswahlDiscriptor
         ComboBoxArtikel.Items.Clear()
         For Each foundFile As String In My.Computer.FileSystem.GetFiles(Descriptorpath) 'Read Path
             'get discriptor name
-            n = InStrRev(foundFile, "\", -1)
+            n = InStrRev(foundFile.Replace("/", "\"), "\", -1)
             DiscriptorName = Mid(foundFile, n + 1, Len(foundFile) - n - 4)
             AddComboBoxDiscriptor(DiscriptorName)
 

@@ -847,7 +847,7 @@ Partial Public Class MDIParent1
 
         For Each foundFile As String In My.Computer.FileSystem.GetFiles(Descriptorpath)
 
-            i = InStrRev(foundFile, "\")
+            i = InStrRev(foundFile.Replace("/", "\"), "\")
             DateiNameString = Mid(foundFile, i + 1)
 
             ' Only the file name after the last "\" is compared, case-insensitively, with
