@@ -1,5 +1,4 @@
 Partial Class FormMerkmalsdaten
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents CmdUebernahme As System.Windows.Forms.Button
     Friend WithEvents CmdEnd As System.Windows.Forms.Button

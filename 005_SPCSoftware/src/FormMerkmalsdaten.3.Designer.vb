@@ -1,5 +1,4 @@
 Partial Class FormMerkmalsdaten
-    Inherits System.Windows.Forms.Form
 
     Friend WithEvents TxtBediener As System.Windows.Forms.TextBox
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox
