@@ -1,4 +1,5 @@
 Partial Class FormMerkmalsdaten
+    Inherits System.Windows.Forms.Form
 
     Friend WithEvents CmdUebernahme As System.Windows.Forms.Button
     Friend WithEvents CmdEnd As System.Windows.Forms.Button

@@ -1,9 +1,11 @@
 Imports SPC_Software.SPC_Module_Data
 Imports SPC_Software.Modul_Auswertung
+Imports SPC_Software.Module_SPC_Multi
 Imports SPC_Software.Modul_Global_Variablen
 Imports SPC_Software.Modul_Sprache
 
 Partial Public Class FormMerkmalsdaten
+    Inherits System.Windows.Forms.Form
 
     Private Sub Sprache_anpassen()
         ' Declaring the language object as Object makes each loadtext call late-bound, so it is

@@ -1,4 +1,5 @@
 Partial Class FormMerkmalsdaten
+    Inherits System.Windows.Forms.Form
 
     Friend WithEvents TxtBediener As System.Windows.Forms.TextBox
     Friend WithEvents PictureBox1 As System.Windows.Forms.PictureBox

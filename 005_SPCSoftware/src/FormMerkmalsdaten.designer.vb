@@ -1,4 +1,5 @@
 Partial Class FormMerkmalsdaten
+    Inherits System.Windows.Forms.Form
 
     'NOTE: The following procedure is required by the Windows Form Designer
     'It can be modified using the Windows Form Designer.  
