@@ -16,9 +16,11 @@ Module Modul_Ini_Datei
                     ByVal lpDefault As String, ByVal lpReturnedString As String, _
                     ByVal nSize As Integer, ByVal lpFileName As String) As Integer
 
+    ' Key and value are passed as plain strings: Mono cannot pass Nothing (the null that deletes) as
+    ' a writable VB string buffer.
     Private Declare Function WritePrivateProfileString Lib "kernel32" Alias "WritePrivateProfileStringA" ( _
-                    ByVal lpApplicationName As String, ByVal lpKeyName As String, _
-                    ByVal lpString As String, ByVal lpFileName As String) As Integer
+                    ByVal lpApplicationName As String, <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpKeyName As String, _
+                    <Runtime.InteropServices.MarshalAs(Runtime.InteropServices.UnmanagedType.LPStr)> ByVal lpString As String, ByVal lpFileName As String) As Integer
 
     'api löscht einen Eintrag einer .ini Datei
     Private Declare Function DeletePrivateProfileSection Lib "kernel32" Alias "WritePrivateProfileStringA" ( _
