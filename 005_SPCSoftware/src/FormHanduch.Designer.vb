@@ -1,0 +1,81 @@
+<Global.Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
+Partial Class FormHanduch
+    Inherits System.Windows.Forms.Form
+
+    'Das Formular überschreibt den Löschvorgang, um die Komponentenliste zu bereinigen.
+    <System.Diagnostics.DebuggerNonUserCode()> _
+    Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+        Try
+            If disposing AndAlso components IsNot Nothing Then
+                components.Dispose()
+            End If
+        Finally
+            MyBase.Dispose(disposing)
+        End Try
+    End Sub
+
+    'Wird vom Windows Form-Designer benötigt.
+    Private components As System.ComponentModel.IContainer
+
+    'Hinweis: Die folgende Prozedur ist für den Windows Form-Designer erforderlich.
+    'Das Bearbeiten ist mit dem Windows Form-Designer möglich.  
+    'Das Bearbeiten mit dem Code-Editor ist nicht möglich.
+    <System.Diagnostics.DebuggerStepThrough()> _
+    Private Sub InitializeComponent()
+        Me.LblDatei = New System.Windows.Forms.Label
+        Me.CmdHandbuch = New System.Windows.Forms.Button
+        Me.CmdEnd = New System.Windows.Forms.Button
+        Me.SuspendLayout()
+        '
+        'LblDatei
+        '
+        Me.LblDatei.Location = New System.Drawing.Point(12, 20)
+        Me.LblDatei.Name = "LblDatei"
+        Me.LblDatei.Size = New System.Drawing.Size(460, 60)
+        Me.LblDatei.TabIndex = 0
+        Me.LblDatei.Text = "Handbuch"
+        '
+        'CmdHandbuch
+        '
+        Me.CmdHandbuch.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CmdHandbuch.Location = New System.Drawing.Point(168, 95)
+        Me.CmdHandbuch.Name = "CmdHandbuch"
+        Me.CmdHandbuch.Size = New System.Drawing.Size(149, 48)
+        Me.CmdHandbuch.TabIndex = 1
+        Me.CmdHandbuch.Text = "Handbuch"
+        Me.CmdHandbuch.UseVisualStyleBackColor = True
+        '
+        'CmdEnd
+        '
+        Me.CmdEnd.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.CmdEnd.Font = New System.Drawing.Font("Microsoft Sans Serif", 12.0!, System.Drawing.FontStyle.Bold, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
+        Me.CmdEnd.Location = New System.Drawing.Point(323, 95)
+        Me.CmdEnd.Name = "CmdEnd"
+        Me.CmdEnd.Size = New System.Drawing.Size(149, 48)
+        Me.CmdEnd.TabIndex = 2
+        Me.CmdEnd.Text = "OK"
+        Me.CmdEnd.UseVisualStyleBackColor = True
+        '
+        'FormHanduch
+        '
+        Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
+        Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
+        Me.CancelButton = Me.CmdEnd
+        Me.ClientSize = New System.Drawing.Size(484, 155)
+        Me.Controls.Add(Me.LblDatei)
+        Me.Controls.Add(Me.CmdHandbuch)
+        Me.Controls.Add(Me.CmdEnd)
+        Me.FormBorderStyle = System.Windows.Forms.FormBorderStyle.FixedDialog
+        Me.MaximizeBox = False
+        Me.MinimizeBox = False
+        Me.Name = "FormHanduch"
+        Me.ShowInTaskbar = False
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.Text = "Handbuch"
+        Me.ResumeLayout(False)
+
+    End Sub
+    Friend WithEvents LblDatei As System.Windows.Forms.Label
+    Friend WithEvents CmdHandbuch As System.Windows.Forms.Button
+    Friend WithEvents CmdEnd As System.Windows.Forms.Button
+End Class
