@@ -223,7 +223,8 @@ Module SPC_Module_Data
             Discriptorname = "demomode.dcp"
             Exit Sub
         End If
-        Discriptorname = GetPrivINI(ProjektIniDatei(), ProjectIni_AllgmeineDaten, ProjektIni_DiscriptorAktName, "demomode.dcp")
+        ' No default descriptor: without one, CheckKeyStart looks for the dongle and offers demo mode.
+        Discriptorname = GetPrivINI(ProjektIniDatei(), ProjectIni_AllgmeineDaten, ProjektIni_DiscriptorAktName, "")
     End Sub
 
     Public Sub GetAllgStatDaten()

@@ -19,6 +19,7 @@
 #include <string.h>
 #include <strings.h>
 #include <time.h>
+#include <sys/stat.h>
 
 /* ---- the file as lines ---------------------------------------------------------------------- */
 
@@ -68,9 +69,11 @@ static int ini_load(ini_t *f, const char *path)
     FILE *fp;
     char *buf, *s, *e;
     long size;
+    struct stat st;
 
     memset(f, 0, sizeof *f);
     f->eol = "\r\n";
+    if (stat(path, &st) == 0 && !S_ISREG(st.st_mode)) return 0;   /* a folder, not a file */
     fp = fopen(path, "rb");
     if (!fp) return errno == ENOENT;
     fseek(fp, 0, SEEK_END);
