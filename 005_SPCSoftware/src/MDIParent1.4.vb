@@ -77,7 +77,7 @@ Partial Public Class MDIParent1
                 style = MsgBoxStyle.Question Or MsgBoxStyle.YesNo
                 Btn = MsgBox("Demo Mode ?", style)
                 If Btn = MsgBoxResult.No Then
-                    Me.Close()
+                    Me.BeginInvoke(New MethodInvoker(AddressOf Me.Close)) ' after Load: Mono cannot close a form inside its Load
                 Else
                     Discriptorname = "demomode.dcp"
                     mnuMessinterfaceITEM.Enabled = False
