@@ -80,6 +80,7 @@ Public Class FormDruckerWaehlen
                 End If
             End With
         Else
+            prdoc.PrinterSettings.PrintToFile = False
             DialogResult = Windows.Forms.DialogResult.OK
         End If
 
