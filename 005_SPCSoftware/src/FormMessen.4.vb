@@ -277,6 +277,7 @@ Partial Public Class FormMessen
         .SelectionBackColor = Color.Yellow
         .SelectionForeColor = Color.Black
       End With
+      .AllowUserToAddRows = False
       ' At least 2 rows are created, even when AllgAnzMerk * AllgAnzSTP is smaller.
       If (AllgAnzMerk * AllgAnzSTP) < 2 Then
         .RowCount = 2

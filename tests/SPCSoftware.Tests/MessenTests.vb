@@ -1,0 +1,221 @@
+Imports System.Windows.Forms
+
+' Job 15: measuring in demo mode with the keyboard, then the rules it rests on.
+Public Class MessenTests
+
+    ''' <summary>
+    ''' A plan written through the program's own routines (PutAllgDaten, PutMerkmalDaten) and
+    ''' loaded as MDIParent1 loads it: characteristics Laenge 10 and Breite 20, tolerance ±0.1.
+    ''' </summary>
+    Private Sub PlanAnlegen(AnzSTP As Integer)
+        NeuerProgrammordner()
+        DemoDescriptorWaehlen()
+        GetAktPPName()
+        GetAllgDaten()
+        AllgAnzSTP = AnzSTP
+        AllgAnzMerk = 2
+        AllgKeineDatenablage = False
+        AllgTXTDatenablage = True
+        PutAllgDaten()
+        GetMerkmalDaten()
+        MIni(1, 3) = "Laenge"
+        MIni(2, 3) = "Breite"
+        MIni(2, 4) = "20"
+        PutMerkmalDaten()
+        Aufrufen(Hauptfenster(), "AktuPPDaten")
+        InitSprachDLL(0)
+        LastAuftrag = "A-1"
+        LastPruefername = "Meier"
+    End Sub
+
+    ''' <summary>
+    ''' FormMessen after its Load. Load only adds the demo notice (a MsgBox) for demomode.dcp,
+    ''' so the descriptor name is held back while it runs.
+    ''' </summary>
+    Private Function MessenOeffnen() As FormMessen
+        Dim Fenster As New FormMessen
+        Discriptorname = ""
+        Aufrufen(Fenster, "FormMessen_Load", Fenster, EventArgs.Empty)
+        Discriptorname = "demomode.dcp"
+        Return Fenster
+    End Function
+
+    ''' <summary>A value typed into the value cell of a row, as the grid ends the edit.</summary>
+    Private Sub Eintippen(Fenster As FormMessen, Zeile As Integer, Wert As String)
+        Fenster.DataGridViewMW.Rows(Zeile).Cells(6).Value = Wert
+        Aufrufen(Fenster, "DataGridViewMW_CellEndEdit", Fenster.DataGridViewMW, New DataGridViewCellEventArgs(6, Zeile))
+    End Sub
+
+    <Fact>
+    Public Sub StichprobeMessenUndSpeichern()
+        PlanAnlegen(2)
+        Dim Fenster = MessenOeffnen()
+        Assert.Equal(4, Fenster.DataGridViewMW.RowCount)
+
+        Eintippen(Fenster, 0, "10.05")
+        Eintippen(Fenster, 1, "20.09")
+        Eintippen(Fenster, 2, "10.15")
+        Eintippen(Fenster, 3, "19.97")
+        Assert.Equal({1, 1, 3, 1}, Enumerable.Range(0, 4).Select(Function(z) CInt(Fenster.DataGridViewMW.Rows(z).Cells(8).Tag)))
+
+        ' "Neue Stichprobe" answered with Yes.
+        EinzelwerteSpeichern()
+        Messdatenablage()
+        StatistikDatenSpeichern()
+        Fenster.Dispose()
+
+        EinzelwerteEinlesen()
+        Assert.Equal(2, LastEW)
+        Assert.Equal(10.05F, DateiEinzelwerte(1, 1).IstWert)
+        Assert.Equal(20.09F, DateiEinzelwerte(2, 1).IstWert)
+        Assert.Equal(10.15F, DateiEinzelwerte(1, 2).IstWert)
+        Assert.Equal(3, DateiEinzelwerte(1, 2).Tag)
+        Assert.Equal("A-1", DateiEinzelwerte(2, 2).Auftrag)
+        Assert.Equal(2, IO.File.ReadAllLines(Datenablagepath & "\" & DefaultProjekt & ".txt").Count(Function(l) l.Contains("Meier")))
+
+        ' Opened again, the form builds the statistics of both characteristics from the stored
+        ' parts; the next sample's save puts them into the statistics files.
+        MessenOeffnen().Dispose()
+        StatistikDatenSpeichern()
+        ReDim His(49)
+        StatistikDatenEinlesen()
+        Assert.Equal(2L, His(1).NGesamt)
+        Assert.Equal(1L, His(1).Ausschuss)
+        Assert.Equal(2L, His(2).NGesamt)
+        Assert.Equal(0L, His(2).Ausschuss)
+    End Sub
+
+    <Fact>
+    Public Sub ToleranzBewertung()
+        ReDim MIni(2, 28)
+        ' Characteristic 1 two-sided ±0.1, characteristic 2 one-sided 0 .. 0.1.
+        MIni(1, 7) = "0.1" : MIni(1, 8) = "-0.1"
+        MIni(2, 7) = "0.1" : MIni(2, 8) = "0"
+        Dim Bewertung = Function(MNr As Integer, Reaktion As String, Wert As Single) As String
+                            MIni(MNr, 14) = Reaktion
+                            MerkmalAuswerten(MNr, Wert)
+                            Return If(MerkIO, "gut", "") & If(MerkAuschuss, "aus", "") & If(MerkNacharbeit, "nach", "")
+                        End Function
+
+        Assert.Equal("gut", Bewertung(1, "1", 0.05F))
+        Assert.Equal("gut", Bewertung(1, "1", 0.09F))   ' in the warning band
+        Assert.Equal("gut", Bewertung(1, "1", 0.1F))
+        Assert.Equal("aus", Bewertung(1, "1", 0.15F))
+        Assert.Equal("aus", Bewertung(1, "1", -0.15F))
+        Assert.Equal("nach", Bewertung(1, "2", 0.15F))
+        Assert.Equal("aus", Bewertung(1, "2", -0.15F))
+        Assert.Equal("aus", Bewertung(1, "3", 0.15F))
+        Assert.Equal("nach", Bewertung(1, "3", -0.15F))
+        Assert.Equal("nach", Bewertung(1, "4", -0.15F))
+        Assert.Equal("gut", Bewertung(2, "1", 0.05F))
+        Assert.Equal("aus", Bewertung(2, "1", -0.01F))
+        Assert.Equal("nach", Bewertung(2, "4", 0.12F))
+    End Sub
+
+    <Fact>
+    Public Sub UnfertigeStichprobeBleibtErhalten()
+        PlanAnlegen(2)
+        Dim Fenster = MessenOeffnen()
+        Eintippen(Fenster, 0, "10.05")
+        Eintippen(Fenster, 1, "20.2")
+        ' "Messen beenden" on an unfinished sample, answered with Yes.
+        MesswerteZwischenSpeichern()
+        Fenster.Dispose()
+
+        ' Opened again: the kept values are offered and stand in the grid.
+        Fenster = MessenOeffnen()
+        Assert.True(AlteStichprobe)
+        Assert.Equal("10.05", Fenster.DataGridViewMW.Rows(0).Cells(6).Value)
+        Assert.Equal("20.20", Fenster.DataGridViewMW.Rows(1).Cells(6).Value)
+        Assert.Equal({1, 3, 0, 0}, Enumerable.Range(0, 4).Select(Function(z) CInt(Fenster.DataGridViewMW.Rows(z).Cells(8).Tag)))
+        Assert.Equal(2, AktRowMerk)
+        Assert.Equal(1L, His(2).Ausschuss)
+        Fenster.Dispose()
+
+        ' Once the sample is saved the intermediate file is gone, and nothing is offered.
+        IO.File.Delete(ProjektPath & "\" & DefaultProjekt & "\ZWEinzel.Dat")
+        MessenOeffnen().Dispose()
+        Assert.False(AlteStichprobe)
+    End Sub
+
+    <Fact>
+    Public Sub NMinusEinsLoeschtDasLetzteTeil()
+        PlanAnlegen(2)
+        Dim Fenster = MessenOeffnen()
+        Eintippen(Fenster, 0, "10.05")
+        Eintippen(Fenster, 1, "20.2")
+        Assert.Equal(2, AktRowMerk)
+
+        Aufrufen(Fenster, "CmdNMinusEins_Click", Fenster.CmdNMinusEins, EventArgs.Empty)
+
+        Assert.Equal(1, AktRowMerk)
+        Assert.Equal("", Fenster.DataGridViewMW.Rows(1).Cells(6).Value)
+        Assert.Equal(0, CInt(Fenster.DataGridViewMW.Rows(1).Cells(8).Tag))
+        Assert.Equal(0, DateiEinzelwerte(2, LastEW + 1).Tag)
+        Assert.Equal(1, DateiEinzelwerte(1, LastEW + 1).Tag)
+        Assert.False(Fenster.CmdNMinusEins.Enabled)
+
+        Eintippen(Fenster, 1, "20.03")
+        Assert.Equal(1, CInt(Fenster.DataGridViewMW.Rows(1).Cells(8).Tag))
+        Assert.Equal(20.03F, DateiEinzelwerte(2, LastEW + 1).IstWert)
+        Fenster.Dispose()
+    End Sub
+
+    <Fact>
+    Public Sub ReferenzNachStueckzahlUndZeit()
+        PlanAnlegen(2)
+        AllgRefStart = False
+        AllgRefMuss = True
+        AllgRefStueck = 4
+        AllgRefZeit = 0
+        AllgRefAnzStueck = 0
+        Assert.True(CheckReferenz())
+        Assert.Equal(4, AllgRefAnzStueck)
+        Assert.False(CheckReferenz())
+
+        ' The measuring form counts down one per part.
+        Dim Fenster = MessenOeffnen()
+        For Teil = 0 To 1
+            Eintippen(Fenster, 2 * Teil, "10")
+            Eintippen(Fenster, 2 * Teil + 1, "20")
+        Next
+        Fenster.Dispose()
+        Assert.Equal(3, AllgRefAnzStueck)
+        AllgRefAnzStueck = 0
+        Assert.True(CheckReferenz())
+        Assert.Equal(4, Val(GetPrivINI(ProjektPath & "\" & DefaultProjekt & "\" & ProjektIni, ProjectIni_AllgmeineDaten, ProjectIni_RefAnzStueck, "")))
+
+        AllgRefStueck = 0
+        AllgRefZeit = 10
+        AllgRefTicks = Now.AddMinutes(-9).Ticks
+        Assert.False(CheckReferenz())
+        AllgRefTicks = Now.AddMinutes(-11).Ticks
+        Assert.True(CheckReferenz())
+        Assert.False(CheckReferenz())
+    End Sub
+
+    <Fact>
+    Public Sub DatenablageCSV()
+        PlanAnlegen(2)
+        AllgTXTDatenablage = False
+        AllgCSVDatenablage = True
+        Dim Fenster = MessenOeffnen()
+        Eintippen(Fenster, 0, "10.05")
+        Eintippen(Fenster, 1, "20.09")
+        Eintippen(Fenster, 2, "9.98")
+        Eintippen(Fenster, 3, "19.97")
+        Fenster.Dispose()
+
+        Messdatenablage()
+
+        Dim Zeilen = IO.File.ReadAllLines(Datenablagepath & "\" & DefaultProjekt & ".csv")
+        Dim S = GetListSeparator()
+        Assert.Equal(4, Zeilen.Length)
+        Assert.Equal(lngDLL.loadtext(3000) & " : " & DefaultProjekt, Zeilen(0))
+        Dim Teil1 = Zeilen(2).Split(S)
+        Assert.Equal({"10.05", "20.09", "A-1", "Meier", ""}, {Teil1(2), Teil1(5), Teil1(6), Teil1(7), Teil1(8)})
+        Dim Teil2 = Zeilen(3).Split(S)
+        Assert.Equal({"9.98", "19.97"}, {Teil2(2), Teil2(5)})
+    End Sub
+
+End Class
