@@ -422,7 +422,7 @@ Partial Public Class FormMessen
                 ' An empty ident string means no ident check, and IdentFehler stays False.
                 ' Otherwise the ident may appear anywhere in the received string, because InStr
                 ' returns 0 only when it is not found.
-                If DiscriptorIdentStr(DPos).Length > 0 Then   'Wenn Identstring gefordert ist ca. 10 sek. einlesen des Messmittels auf diese Bedigung
+                If DPos <= MaxAnzKanal AndAlso DiscriptorIdentStr(DPos).Length > 0 Then   'Wenn Identstring gefordert ist ca. 10 sek. einlesen des Messmittels auf diese Bedigung
                     If InStr(SSInputStr, DiscriptorIdentStr(DPos)) = 0 Then
                         IdentFehler = True
                     Else
