@@ -142,9 +142,8 @@ Module ModuleStatistik
         Dim sig As Single
 
         ' These factor tables are indexed by the sample size MIni(MNr, 26), with zeros at 0 and 1.
-        ' They are strings with a decimal comma and are converted where used, so the result
-        ' depends on the current culture's decimal separator. t holds entries up to 24, the others
-        ' up to 25.
+        ' They are written with a decimal comma and turned into numbers below, so the result is
+        ' the same under every culture. t holds entries up to 24, the others up to 25.
         t(0) = "0"
         t(1) = "0"
         t(2) = "1,88"
@@ -353,6 +352,11 @@ Module ModuleStatistik
         DekFak(23) = "0,9887"
         DekFak(24) = "0,9892"
         DekFak(25) = "0,9896"
+        For Each Tabelle As Object() In {t, d2, D3, D4, D6, d4q, d3q, DekFak}
+            For j = 0 To UBound(Tabelle)
+                Tabelle(j) = Val(Replace(Tabelle(j), ",", "."))
+            Next
+        Next
 
         ' Attributive values skip the control chart and only update the overall counts and
         ' histogram below.

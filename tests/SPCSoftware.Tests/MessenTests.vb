@@ -218,4 +218,24 @@ Public Class MessenTests
         Assert.Equal({"9.98", "19.97"}, {Teil2(2), Teil2(5)})
     End Sub
 
+    ''' <summary>
+    ''' The control limits that measuring computes per sample: x-bar/R chart of five parts, so
+    ''' A2 = 0.577 and D4 = 2.114 (written "0,577" in the tables), under the running culture.
+    ''' </summary>
+    <Fact>
+    Public Sub RegelkartengrenzenEinerStichprobe()
+        PlanAnlegen(5)
+        MIni(1, 19) = 2
+        MIni(1, 26) = 5
+        ReDim RK(0 To 49)
+        ReDim RKSTP(0 To 49, 0 To 25)
+        For Each Wert In {9.98F, 10.0F, 10.02F, 10.04F, 9.96F}
+            Statistikberechnen(1, False, Wert, "1")
+        Next
+        Assert.Equal(10.0, RK(1).xqq, 4)
+        Assert.Equal(0.08, RK(1).qrange, 4)
+        Assert.Equal(10.0 + 0.577 * 0.08, RK(1).OEGx, 4)
+        Assert.Equal(2.114 * 0.08, RK(1).OEGSR, 4)
+    End Sub
+
 End Class
