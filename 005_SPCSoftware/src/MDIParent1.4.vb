@@ -93,6 +93,7 @@ Partial Public Class MDIParent1
         Dim Regtest As Long = key.GetValue("Key1")
         TimerHasp.Enabled = False
 
+        DongelError = 9999
         Try
             DongelError = SearchSGL()
         Catch ex As Exception
