@@ -37,40 +37,41 @@ Module Modul_Sprache
 
                 Case 0
                     lngDLL = Nothing
-                    lngDLL = New SPC_DLL2_DE.SPC_Sprach_DLL
+                    lngDLL = Activator.CreateInstance("SPC_DLL2_DE", "SPC_DLL2_DE.SPC_Sprach_DLL").Unwrap()
                     lngDLL.IniDLL()
 
                 Case 1
                     lngDLL = Nothing
-                    lngDLL = New SPC_DLL2_GB.SPC_Sprach_DLL
+                    lngDLL = Activator.CreateInstance("SPC_DLL2_GB", "SPC_DLL2_GB.SPC_Sprach_DLL").Unwrap()
                     lngDLL.IniDLL()
 
                 Case 2
                     lngDLL = Nothing
-                    lngDLL = New SPC_DLL2_FR.SPC_Sprach_DLL
+                    lngDLL = Activator.CreateInstance("SPC_DLL2_FR", "SPC_DLL2_FR.SPC_Sprach_DLL").Unwrap()
                     lngDLL.IniDLL()
 
                 Case 3
                     lngDLL = Nothing
-                    lngDLL = New SPC_DLL2_ES.SPC_Sprach_DLL
+                    lngDLL = Activator.CreateInstance("SPC_DLL2_ES", "SPC_DLL2_ES.SPC_Sprach_DLL").Unwrap()
                     lngDLL.IniDLL()
 
                 Case 4
                     lngDLL = Nothing
-                    lngDLL = New SPC_DLL2_IT.SPC_Sprach_DLL
+                    lngDLL = Activator.CreateInstance("SPC_DLL2_IT", "SPC_DLL2_IT.SPC_Sprach_DLL").Unwrap()
                     lngDLL.IniDLL()
 
                 Case 7
                     lngDLL = Nothing
-                    lngDLL = New SPC_DLL2_DK.SPC_Sprach_DLL
+                    lngDLL = Activator.CreateInstance("SPC_DLL2_DK", "SPC_DLL2_DK.SPC_Sprach_DLL").Unwrap()
                     lngDLL.IniDLL()
 
             End Select
         Catch ex As Exception
-            ' If creating or initializing the chosen library throws, English is loaded instead; an
-            ' exception from this fallback is not caught and reaches the caller.
+            ' If creating or initializing the chosen library throws (each is loaded by name, so a
+            ' missing library file throws here too), English is loaded instead; an exception from
+            ' this fallback is not caught and reaches the caller.
             lngDLL = Nothing
-            lngDLL = New SPC_DLL2_GB.SPC_Sprach_DLL
+            lngDLL = Activator.CreateInstance("SPC_DLL2_GB", "SPC_DLL2_GB.SPC_Sprach_DLL").Unwrap()
             lngDLL.IniDLL()
         End Try
 
