@@ -34,7 +34,7 @@ Public Class FormPPImportieren
         For Each foldername As String In My.Computer.FileSystem.GetDirectories(SrcFolder, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, "*.*")
             ' Only the folder name is listed, because the import rebuilds the full path from
             ' SrcFolder.
-            Index = InStrRev(foldername, "\")
+            Index = InStrRev(foldername.Replace("/", "\"), "\")
             If Index = 0 Then
                 TmpFolder = foldername
             Else
@@ -63,7 +63,7 @@ Public Class FormPPImportieren
         'Ermitteln ob Prüfplan bereits im Verzeichnis "Prüfpläne" vorhanden ist!
         For Each foldername As String In My.Computer.FileSystem.GetDirectories(ProjektPathName, _
     Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, "*")
-            Index = InStrRev(foldername, "\")
+            Index = InStrRev(foldername.Replace("/", "\"), "\")
             ExistingDir = Mid(foldername, Index + 1)
             Index = InStrRev(TmpPPName, "\")
             Dir = Mid(TmpPPName, Index + 1)
@@ -108,7 +108,7 @@ Public Class FormPPImportieren
         Index = InStrRev(TmpPPName, "\")
         PPName = Mid(TmpPPName, Index + 1)
         FullDir = Mid(TmpPPName, 1, Index - 1)
-        Index = InStrRev(FullDir, "\")
+        Index = InStrRev(FullDir.Replace("/", "\"), "\")
         ' Data and EW are looked for beside the selected source folder, not inside it. With
         ' "D:\Proj\Plans\P1" the result is "D:\Proj\Data", and files named "P1.*" are copied from
         ' there.
@@ -121,7 +121,7 @@ Public Class FormPPImportieren
         On Error GoTo 0
         ' GetFiles throws if the Data folder next to the source folder does not exist.
         For Each FileI In My.Computer.FileSystem.GetFiles(TmpPPName2, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, PPName & ".*")
-            Index = InStrRev(FileI, "\")
+            Index = InStrRev(FileI.Replace("/", "\"), "\")
             If Index = 0 Then
                 TmpFileI = FileI
             Else
@@ -133,14 +133,14 @@ Public Class FormPPImportieren
         Index = InStrRev(TmpPPName, "\")
         PPName = Mid(TmpPPName, Index + 1)
         FullDir = Mid(TmpPPName, 1, Index - 1)
-        Index = InStrRev(FullDir, "\")
+        Index = InStrRev(FullDir.Replace("/", "\"), "\")
         TmpPPName2 = Mid(TmpPPName, 1, Index)
         TmpPPName2 = TmpPPName2 & "EW"
         On Error Resume Next
         MkDir(Einzelwertpath)
         On Error GoTo 0
         For Each FileI In My.Computer.FileSystem.GetFiles(TmpPPName2, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, PPName & "_EW.*")
-            Index = InStrRev(FileI, "\")
+            Index = InStrRev(FileI.Replace("/", "\"), "\")
             If Index = 0 Then
                 TmpFileI = FileI
             Else

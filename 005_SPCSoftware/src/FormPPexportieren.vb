@@ -55,7 +55,7 @@ Public Class FormPPexportieren
 
         FolderBrowserDialog1.ShowDialog()
         OriginalPfad = FolderBrowserDialog1.SelectedPath
-        Delim = InStrRev(OriginalPfad, "\")
+        Delim = InStrRev(OriginalPfad.Replace("/", "\"), "\")
         DestFolder = OriginalPfad
         ' A path ending in "\" (such as a drive root "D:\") gets "Project" appended directly, and
         ' any other path gets "\Project". Only a path whose last segment is already "Project" is
@@ -85,7 +85,7 @@ Public Class FormPPexportieren
         For Each dir As String In My.Computer.FileSystem.GetDirectories(DestFolder, FileIO.SearchOption.SearchTopLevelOnly, "*")
             ' The full paths are compared, so the overwrite question appears only when the plan's
             ' folder already exists in the target.
-            If dir = DestFolder & "\" & TmpPPName Then
+            If dir.Replace("/", "\") = (DestFolder & "\" & TmpPPName).Replace("/", "\") Then
                 Antwort = MsgBox(Text4 & vbCrLf & Text5, vbQuestion + vbYesNo, TmpPPName)
                 If Antwort = vbNo Then
                     Me.LblInfo.Text = Text6
@@ -118,7 +118,7 @@ Public Class FormPPexportieren
         ' Kopieren alle Messdateien des Prüfplans
         For Each file As String In My.Computer.FileSystem.GetFiles(Datenablagepath, FileIO.SearchOption.SearchTopLevelOnly, TmpPPName & ".*")
             ' Only the file name is kept, so the copy lands directly in the target folder.
-            Delim = InStrRev(file, "\")
+            Delim = InStrRev(file.Replace("/", "\"), "\")
             If Delim = 0 Then
                 DirName = file
             Else
@@ -137,7 +137,7 @@ Public Class FormPPexportieren
 
         ' Kopieren alle EW-Dateien des Prüfplans
         For Each ew_file As String In My.Computer.FileSystem.GetFiles(Einzelwertpath, FileIO.SearchOption.SearchTopLevelOnly, TmpPPName & "_EW.*")
-            Delim = InStrRev(ew_file, "\")
+            Delim = InStrRev(ew_file.Replace("/", "\"), "\")
             If Delim = 0 Then
                 DirName = ew_file
             Else
