@@ -101,6 +101,8 @@ End Sub
     Private Sub FormPPVerwaltung_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
         Spracheanpassen()
+        ' Mono raises Activated only through a window manager, so the list is filled here as well.
+        DirPP()
 
         ' Tag = 1 opens the dialog with deletion disabled.
         If Me.Tag = 1 Then

@@ -162,6 +162,8 @@ Public Class FormPPexportieren
         'Set language
         '
         Spracheanpassen()
+        ' Mono raises Activated only through a window manager, so the list is filled here as well.
+        DirPP()
 
         TextBox1.Text = Text10
     End Sub
