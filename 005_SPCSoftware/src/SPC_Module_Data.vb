@@ -223,8 +223,9 @@ Module SPC_Module_Data
             Discriptorname = "demomode.dcp"
             Exit Sub
         End If
-        ' No default descriptor: without one, CheckKeyStart looks for the dongle and offers demo mode.
-        Discriptorname = GetPrivINI(ProjektIniDatei(), ProjectIni_AllgmeineDaten, ProjektIni_DiscriptorAktName, "")
+        ' A plan without a descriptor of its own (a new plan) keeps the one in use, as FormAllgPPDaten
+        ' needs a name; at the start there is none, and CheckKeyStart looks for the dongle and offers demo mode.
+        Discriptorname = GetPrivINI(ProjektIniDatei(), ProjectIni_AllgmeineDaten, ProjektIni_DiscriptorAktName, "" & Discriptorname)
     End Sub
 
     Public Sub GetAllgStatDaten()
