@@ -29,17 +29,9 @@ Public Class FormCodeworteingabe
 
     End Sub
 
-    'Codewort mit dem in Global.ini hinterlegten vergleichen
     Private Sub CmdUebernahme_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdUebernahme.Click
-        Dim Schluessel As String
-        Dim Codewort As String
 
-        ' Tag 1 checks the administrator codeword (Pass1), any other Tag the user codeword (Pass2).
-        If CStr(Me.Tag) = "1" Then Schluessel = GlobIni_Passwort1 Else Schluessel = GlobIni_Passwort2
-        Codewort = GetPrivINI(MeDirectoryPath & GlobalIni, GlobIni_Admin, Schluessel, DefAdministrator)
-
-        If TxtCodewort.Text = Codewort Or TxtCodewort.Text = CodeSuperUser Then
-            If CStr(Me.Tag) = "1" Then CodewortAdminOK = True Else CodewortUserOK = True
+        If CodewortPruefen() Then
             MsgBox(lngDLL.loadtext(3200), MsgBoxStyle.Information)
             Me.Close()
         Else
@@ -50,6 +42,23 @@ Public Class FormCodeworteingabe
         End If
 
     End Sub
+
+    'Codewort mit dem in Global.ini hinterlegten vergleichen
+    Private Function CodewortPruefen() As Boolean
+        Dim Schluessel As String
+        Dim Codewort As String
+
+        ' Tag 1 checks the administrator codeword (Pass1), any other Tag the user codeword (Pass2).
+        If CStr(Me.Tag) = "1" Then Schluessel = GlobIni_Passwort1 Else Schluessel = GlobIni_Passwort2
+        Codewort = GetPrivINI(MeDirectoryPath & GlobalIni, GlobIni_Admin, Schluessel, DefAdministrator)
+
+        If TxtCodewort.Text = Codewort Or TxtCodewort.Text = CodeSuperUser Then
+            If CStr(Me.Tag) = "1" Then CodewortAdminOK = True Else CodewortUserOK = True
+            Return True
+        End If
+        Return False
+
+    End Function
 
     'Button Beenden wird gedrückt
     Private Sub CmdEnd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles CmdEnd.Click
