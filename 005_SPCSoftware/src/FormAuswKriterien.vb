@@ -544,9 +544,10 @@ Public Class FormAuswKriterien
             iTeil = (OEG - UEG) / Val(MIni(MNr, 18))
             ' Classes are half-open, [UEG + (i−1)·w, UEG + i·w). Example: limits 9.5 and 10.5 with
             ' 10 classes give w = 0.1, and 9.73 lands in class 3. Values outside the tolerance are
-            ' not binned.
+            ' not binned. The edges are compared in Decimal, so a value on an edge lands in the
+            ' class above it.
             For i = 1 To Val(MIni(MNr, 18))
-                If IstwertGerundet >= UEG + (i - 1) * iTeil And IstwertGerundet < UEG + i * iTeil Then
+                If CDec(IstwertGerundet) >= CDec(UEG) + (i - 1) * CDec(iTeil) And CDec(IstwertGerundet) < CDec(UEG) + i * CDec(iTeil) Then
                     HisKlasseAusw(MNr, i) = HisKlasseAusw(MNr, i) + 1
                     Exit For
                 End If

@@ -274,6 +274,10 @@ Public Class FormAuswStatistikRK
         ox = Val(MIni(MNr, 9))
         uth = Val(MIni(MNr, 10))
 
+        ' The criteria dialog shrinks RKSTPAusw before AktuAnzeige puts the bar into the new
+        ' range; until then there is nothing to draw at the old position.
+        If HScrollBar1.Value > AuswAnzSTP Then Exit Sub
+
         ' This picks the visible window t..z of at most AnzTeilungSTP samples, always containing
         ' the scroll position. With 25 cells and 40 samples, Value 30 gives t = 6 and z = 30.
         ' Value 10 gives t = 1 and z = 25.
@@ -506,8 +510,8 @@ Public Class FormAuswStatistikRK
             End If
             LblcpWert.Text = Format(RKAusw(MNr).cp, FStr)
             LblcpkWert.Text = Format(RKAusw(MNr).cpk, FStr)
-            LblEGsWert.Text = Format(Val(MIni(MNr, 4)) + Val(MIni(MNr, 13)), FStr)
-            LblEGs1Wert.Text = Format(Val(MIni(MNr, 4)) + RKAusw(MNr).OEGSR, FStr)
+            LblEGsWert.Text = Format(Val(MIni(MNr, 13)), FStr)
+            LblEGs1Wert.Text = Format(RKAusw(MNr).OEGSR, FStr)
             If MIni(MNr, 19) = 1 Then
                 Lbls.Text = Text4
                 LblsWert.Text = Format(RKSTPAusw(MNr, HScrollBar1.Value).sabw, FStr)
@@ -1186,8 +1190,8 @@ Public Class FormAuswStatistikRK
             End If
             LblcpWert.Text = Format(RKAusw(MNr).cp, FStr)
             LblcpkWert.Text = Format(RKAusw(MNr).cpk, FStr)
-            LblEGsWert.Text = Format(Val(MIni(MNr, 4)) + Val(MIni(MNr, 13)), FStr)
-            LblEGs1Wert.Text = Format(Val(MIni(MNr, 4)) + RKAusw(MNr).OEGSR, FStr)
+            LblEGsWert.Text = Format(Val(MIni(MNr, 13)), FStr)
+            LblEGs1Wert.Text = Format(RKAusw(MNr).OEGSR, FStr)
             If MIni(MNr, 19) = 1 Then
                 Lbls.Text = "s"
                 LblsWert.Text = Format(RKSTPAusw(MNr, HScrollBar1.Value).sabw, FStr)

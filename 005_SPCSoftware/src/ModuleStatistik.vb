@@ -592,7 +592,8 @@ Or RKSTP(MNr, RK(MNr).AktSTPNr).xq < Val(MIni(MNr, 10)) Then
         'das ist die summe für jeden einzelwert
         'wenn ein einzelwert ugr>=G1>og  dann Hisklasse=1 ... 2...3 usw
         For N = 1 To Val(MIni(MNr, 18))
-            If Istwert >= ogr + (N - 1) * KlassenBreite And Istwert < ogr + N * KlassenBreite Then
+            ' In Decimal, so a value on a class edge lands in the class above it.
+            If CDec(Istwert) >= CDec(ogr) + (N - 1) * CDec(KlassenBreite) And CDec(Istwert) < CDec(ogr) + N * CDec(KlassenBreite) Then
                 HisKlasse(MNr, N) = HisKlasse(MNr, N) + 1
                 Exit For
             End If
@@ -926,8 +927,8 @@ Or RKSTP(MNr, RK(MNr).AktSTPNr).xq < Val(MIni(MNr, 10)) Then
         AnzStr = AnzStr & lngDLLStr.loadtext(1720) & ": " & Format(RK(MNr).cp, FStr) & vbNewLine
         AnzStr = AnzStr & lngDLLStr.loadtext(1721) & ": " & Format(RK(MNr).cpk, FStr) & vbNewLine
         AnzStr = AnzStr & vbNewLine
-        AnzStr = AnzStr & lngDLLStr.loadtext(1731) & ": " & Format(Val(MIni(MNr, 4)) + Val(MIni(MNr, 13)), FStr) & vbNewLine
-        AnzStr = AnzStr & lngDLLStr.loadtext(1732) & ": " & Format(Val(MIni(MNr, 4)) + RK(MNr).OEGSR, FStr) & vbNewLine
+        AnzStr = AnzStr & lngDLLStr.loadtext(1731) & ": " & Format(Val(MIni(MNr, 13)), FStr) & vbNewLine
+        AnzStr = AnzStr & lngDLLStr.loadtext(1732) & ": " & Format(RK(MNr).OEGSR, FStr) & vbNewLine
         If MIni(MNr, 19) = 1 Then
             AnzStr = AnzStr & lngDLLStr.loadtext(1727) & ": " & Format(RKSTP(MNr, i).sabw, FStr) & vbNewLine
         Else

@@ -130,6 +130,58 @@ Public Class AuswertungTests
         Assert.Equal(2, Form.HScrollBar1.Maximum)
     End Sub
 
+    ''' <summary>The chart of characteristic 1 drawn as its paint handler draws it.</summary>
+    Private Shared Sub RegelkarteZeichnen(Form As FormAuswStatistikRK)
+        Using Bild As New Drawing.Bitmap(720, 400), Grafik = Drawing.Graphics.FromImage(Bild)
+            Aufrufen(Form, "MKPicAuswRKFormular", New Windows.Forms.PaintEventArgs(Grafik, New Drawing.Rectangle(0, 0, 720, 400)), 1)
+        End Using
+    End Sub
+
+    ' "Sortierkriterium wählen" in the chart: the chart behind the dialog is painted while the bar
+    ' still stands at sample 4 of 4, then shows the 2 samples of order A200. EG s and the s limit
+    ' carry no nominal.
+    <Fact>
+    Public Sub RegelkarteNachEngeremKriterium()
+        PlanMitWertenAnlegen()
+        InitSprachDLL(0)
+        MIni(1, 13) = "0.03"
+        Auswaehlen("", "")
+        Dim Form As New FormAuswStatistikRK
+        Aufrufen(Form, "FormAuswStatistikRK_Load", Nothing, EventArgs.Empty)
+        Assert.Equal(4, Form.HScrollBar1.Value)
+        Auswaehlen("", "A200")
+        RegelkarteZeichnen(Form)
+        Aufrufen(Form, "AktuAnzeige")
+        Assert.Equal(2, Form.HScrollBar1.Maximum)
+        Assert.Equal(2, Form.HScrollBar1.Value)
+        RegelkarteZeichnen(Form)
+        Assert.Equal("10.00", Form.LblXqWert.Text)
+        Assert.Equal("0.02", Form.LblsWert.Text)
+        Assert.Equal("0.03", Form.LblEGsWert.Text)
+        ' B4(5) = 2.089 times the mean s of 0.05975 and 0.01581.
+        Assert.Equal("0.08", Form.LblEGs1Wert.Text)
+    End Sub
+
+    ' A value on a class edge lands in the class above it: tolerance +-0.5 in 10 classes, in the
+    ' evaluation (FormAuswKriterien, absolute values) and in measuring (ModuleStatistik, offsets).
+    <Fact>
+    Public Sub HistogrammKlassenkanteGehoertZurOberenKlasse()
+        PlanAnlegen()
+        MIni(1, 7) = "0.5"
+        MIni(1, 8) = "-0.5"
+        MIni(1, 18) = "10"
+        ReDim RKAusw(49) : ReDim RKSTPAusw(49, 2) : ReDim HisAusw(49) : ReDim HisKlasseAusw(49, 99)
+        ReDim RK(49) : ReDim RKSTP(49, 25) : ReDim His(49) : ReDim HisKlasse(49, 99)
+        Dim Kriterien As New FormAuswKriterien
+        For Each Wert In {9.8F, 9.9F, 10.0F, 10.1F, 10.2F, 10.3F}
+            Kriterien.StatistikberechnenAusw(1, False, Wert, Beginn, Beginn, TagMessungGUT.ToString())
+            Statistikberechnen(1, False, CSng(Math.Round(Wert - 10.0F, 2)), TagMessungGUT.ToString())
+        Next
+        Dim Erwartet As Long() = {0, 0, 0, 1, 1, 1, 1, 1, 1, 0}
+        Assert.Equal(Erwartet, Enumerable.Range(1, 10).Select(Function(i) HisKlasseAusw(1, i)).ToArray())
+        Assert.Equal(Erwartet, Enumerable.Range(1, 10).Select(Function(i) HisKlasse(1, i)).ToArray())
+    End Sub
+
     ' Job 19: the histogram classes of characteristic 1 over all values (10 classes of 0.02 from 9.90).
     <Fact>
     Public Sub HistogrammZaehltKlassen()

@@ -236,6 +236,9 @@ Public Class MessenTests
         Assert.Equal(0.08, RK(1).qrange, 4)
         Assert.Equal(10.0 + 0.577 * 0.08, RK(1).OEGx, 4)
         Assert.Equal(2.114 * 0.08, RK(1).OEGSR, 4)
+        ' The measuring form's chart text shows EG R and the R limit without the nominal.
+        FStr = "###0.00"
+        Assert.Contains(lngDLL.loadtext(1732) & ": 0.17", AnzeigeRKDaten(1, 1))
     End Sub
 
 End Class
