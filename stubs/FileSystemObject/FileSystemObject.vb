@@ -17,6 +17,7 @@ Public Class FileSystemObject
     ''' Copies the folder with its files and subfolders. A destination that ends with "\" is an
     ''' existing folder that receives a copy of the source folder; otherwise the destination is the
     ''' copy itself, made or filled up. Existing files are replaced only when OverWriteFiles is set.
+    ''' A destination that is the source folder itself raises an error and copies nothing.
     ''' </summary>
     Public Sub CopyFolder(ByVal Source As String, ByVal Destination As String, Optional ByVal OverWriteFiles As Boolean = True)
         Dim Quelle As String = Pfad(Source).TrimEnd(IO.Path.DirectorySeparatorChar)
@@ -26,6 +27,9 @@ Public Class FileSystemObject
         End If
         If Ziel.EndsWith(IO.Path.DirectorySeparatorChar) Then
             Ziel = IO.Path.Combine(Ziel, IO.Path.GetFileName(Quelle))
+        End If
+        If IO.Path.GetFullPath(Ziel).TrimEnd(IO.Path.DirectorySeparatorChar) = IO.Path.GetFullPath(Quelle) Then
+            Throw New IO.IOException("Permission denied: a folder cannot be copied onto itself")
         End If
         OrdnerKopieren(Quelle, Ziel, OverWriteFiles)
     End Sub
