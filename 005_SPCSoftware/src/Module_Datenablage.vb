@@ -29,7 +29,7 @@ Module Module_Datenablage
         Dim MBreak As Integer
         Dim LastMessungsNummer As Integer
 
-        dateiname = Datenablagepath & "\" & aktProjektFileName & ".txt"
+        dateiname = AllgPfadDatenablage & "\" & aktProjektFileName & ".txt"
 
         '============================== allgemeine MerkmalLabels ===============================
         Dim MenueLabels As Object
@@ -50,7 +50,7 @@ Module Module_Datenablage
             For STPbreak = 1 To AllgAnzMerk
                 ' The number caption gets the characteristic index appended, one group of captions
                 ' per characteristic.
-                kopftext = kopftext & datum & vbTab & vbTab & zeit & vbTab & nummer _
+                kopftext = kopftext & datum & vbTab & zeit & vbTab & nummer _
                     & STPbreak & vbTab
             Next
 
@@ -113,7 +113,7 @@ Module Module_Datenablage
         Dim MBreak As Integer
         Dim LastMessungsNummer As Integer
         kopftext = ""
-        dateiname = Datenablagepath & "\" & aktProjektFileName & ".csv"
+        dateiname = AllgPfadDatenablage & "\" & aktProjektFileName & ".csv"
 
         '============================== allgemeine MerkmalLabels ===============================
         Dim MenueLabels As Object
@@ -202,9 +202,9 @@ Module Module_Datenablage
         SchreibeMesswerteQsStatDFQ()
         obj = CreateObject("Scripting.FileSystemObject")
         If AllgDFDDatenablage Then
-            dateiname = Datenablagepath & "\" & aktProjektFileName & ".dfd"
+            dateiname = AllgPfadDatenablage & "\" & aktProjektFileName & ".dfd"
         ElseIf AllgDFQDatenablage Then
-            dateiname = Datenablagepath & "\" & aktProjektFileName & ".dfq"
+            dateiname = AllgPfadDatenablage & "\" & aktProjektFileName & ".dfq"
         End If
         ' Errors from here on are skipped. A missing TempEinzelwerte entry or an unopened file
         ' gives no message and the loop carries on.
@@ -294,9 +294,9 @@ Module Module_Datenablage
         ' In DFD mode the header goes to a separate .dfx file next to the .dfd values. In DFQ mode
         ' header and values share the .dfq file.
         If AllgDFDDatenablage Then
-            dateiname = Datenablagepath & "\" & aktProjektFileName & ".dfx"
+            dateiname = AllgPfadDatenablage & "\" & aktProjektFileName & ".dfx"
         ElseIf AllgDFQDatenablage Then
-            dateiname = Datenablagepath & "\" & aktProjektFileName & ".dfq"
+            dateiname = AllgPfadDatenablage & "\" & aktProjektFileName & ".dfq"
         End If
 
         ' Every runtime error from here on is skipped, including a failed FileOpen. The Print and

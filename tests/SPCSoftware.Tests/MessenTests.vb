@@ -194,6 +194,30 @@ Public Class MessenTests
         Assert.False(CheckReferenz())
     End Sub
 
+    ' TXT storage goes to the plan's "Pfad Datenablage", and each caption of the header stands
+    ' above its column (the rows end with a tab).
+    <Fact>
+    Public Sub DatenablageTXTImPfadDesPruefplans()
+        PlanAnlegen(1)
+        Dim Ablage = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "SPCAblage_" & Guid.NewGuid().ToString("N"))).FullName
+        AllgPfadDatenablage = Ablage
+        PutAllgDaten()
+        Aufrufen(Hauptfenster(), "AktuPPDaten")
+        Dim Fenster = MessenOeffnen()
+        Eintippen(Fenster, 0, "10.05")
+        Eintippen(Fenster, 1, "20.09")
+        Fenster.Dispose()
+
+        Messdatenablage()
+
+        Dim Zeilen = IO.File.ReadAllLines(IO.Path.Combine(Ablage, DefaultProjekt & ".txt"))
+        Dim Kopf = Zeilen(2).Split(vbTab)
+        Dim Werte = Zeilen(3).TrimEnd(vbTab).Split(vbTab)
+        Assert.Equal(Kopf.Length, Werte.Length)
+        Assert.Equal({lngDLL.loadtext(3002), lngDLL.loadtext(3003) & "2", lngDLL.loadtext(3005)}, {Kopf(1), Kopf(5), Kopf(7)})
+        Assert.Equal({"20.09", "Meier"}, {Werte(5), Werte(7)})
+    End Sub
+
     <Fact>
     Public Sub DatenablageCSV()
         PlanAnlegen(2)
