@@ -203,6 +203,9 @@ Partial Public Class FormMessen
 	''' keydown F3 für StartMessen
 	''' </summary>
 	Private Sub F3StartMessen()
+		' Mono starts editing on a click into the selected cell; the edit ends before the reading,
+		' so that its empty text is not written back over the value.
+		DataGridViewMW.EndEdit()
 		DataGridViewMW.Select()
 		
 		Dim WertFloat As Single

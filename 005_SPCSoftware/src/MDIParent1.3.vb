@@ -65,6 +65,12 @@ Partial Public Class MDIParent1
         If Toolbar.GetRegTollbar() = 2 Then
             Toolbar.AlwaysOnTop(True)
         End If
+        ' A dialog's default instance that was shown is never disposed. Mono finalizes it at exit,
+        ' and its Dispose(False) lays out a form whose font may already be finalized, which ends
+        ' the process with an error. Disposed here, no finalizer of theirs is left to run.
+        For Each Feld As Reflection.FieldInfo In My.Forms.GetType().GetFields()
+            If Feld.GetValue(My.Forms) IsNot Me Then CType(Feld.GetValue(My.Forms), Form)?.Dispose()
+        Next
 
     End Sub
 
