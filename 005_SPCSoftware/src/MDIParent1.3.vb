@@ -68,8 +68,10 @@ Partial Public Class MDIParent1
         ' A dialog's default instance that was shown is never disposed. Mono finalizes it at exit,
         ' and its Dispose(False) lays out a form whose font may already be finalized, which ends
         ' the process with an error. Disposed here, no finalizer of theirs is left to run.
+        Dim Fenster As Form
         For Each Feld As Reflection.FieldInfo In My.Forms.GetType().GetFields()
-            If Feld.GetValue(My.Forms) IsNot Me Then CType(Feld.GetValue(My.Forms), Form)?.Dispose()
+            Fenster = Feld.GetValue(My.Forms)
+            If Fenster IsNot Me Then Fenster?.Dispose()
         Next
 
     End Sub
