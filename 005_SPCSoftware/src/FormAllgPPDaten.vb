@@ -141,9 +141,9 @@ Public Class FormAllgPPDaten
     'Aufruf des Dialoges zur Bestimmung des Pfades, wo die Daten für die Datenablage hingeschrieben werden
     Private Sub CmdDatenablagePfad_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles CmdDatenablagePfad.Click
 
-        FolderBrowserDialog1.SelectedPath = AllgPfadDatenablage
         FolderBrowserDialog1.SelectedPath = Datenablagepath
-        ' On Cancel, SelectedPath keeps its preset, so the box then shows Datenablagepath.
+        If AllgPfadDatenablage <> "" Then FolderBrowserDialog1.SelectedPath = AllgPfadDatenablage
+        ' On Cancel, SelectedPath keeps its preset, so the box then shows the stored path.
         FolderBrowserDialog1.ShowDialog()
         TxtPfadDatenablage.Text = FolderBrowserDialog1.SelectedPath
 
@@ -153,6 +153,7 @@ Public Class FormAllgPPDaten
     'Anzeige des Teilebildes im Dialogfeld
     Private Sub TxtTBPfad_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtTBPfad.TextChanged
 
+        Dim altesBild As System.Drawing.Image = PictureBoxTB.Image
         Try
             ' Runs on every text change. Empty, missing or non-image paths all clear the picture.
             ' FromFile keeps the file open while the image is shown.
@@ -160,6 +161,13 @@ Public Class FormAllgPPDaten
         Catch ex As Exception
             PictureBoxTB.Image = Nothing
         End Try
+        If altesBild IsNot Nothing Then altesBild.Dispose()
+
+    End Sub
+
+    Private Sub FormAllgPPDaten_Disposed(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+
+        If PictureBoxTB.Image IsNot Nothing Then PictureBoxTB.Image.Dispose()
 
     End Sub
 
