@@ -64,13 +64,13 @@ Public Class FormAuswStatistikHis
         LblGesamtProz.Text = "100,00%"
         Dim PrValue As Single
         ' Share of good parts among all measured. Example: 47 good of 50 shows 94.00%.
-        PrValue = HisAusw(MNr).Gut / HisAusw(MNr).NGesamt
+        If HisAusw(MNr).NGesamt <> 0 Then PrValue = HisAusw(MNr).Gut / HisAusw(MNr).NGesamt Else PrValue = 0
         LblGutProz.Text = Format(PrValue * 100, "0.00") & "%"
         LblGutWert.Text = HisAusw(MNr).Gut
-        PrValue = HisAusw(MNr).Ausschuss / HisAusw(MNr).NGesamt
+        If HisAusw(MNr).NGesamt <> 0 Then PrValue = HisAusw(MNr).Ausschuss / HisAusw(MNr).NGesamt Else PrValue = 0
         LblAusschussProz.Text = Format(PrValue * 100, "0.00") & "%"
         LblAusschussWert.Text = HisAusw(MNr).Ausschuss
-        PrValue = HisAusw(MNr).Nacharbeit / HisAusw(MNr).NGesamt
+        If HisAusw(MNr).NGesamt <> 0 Then PrValue = HisAusw(MNr).Nacharbeit / HisAusw(MNr).NGesamt Else PrValue = 0
         LblNachProz.Text = Format(PrValue * 100, "0.00") & "%"
         LblNachWert.Text = HisAusw(MNr).Nacharbeit
 
@@ -224,10 +224,10 @@ Public Class FormAuswStatistikHis
 
         Dim Sx, Sy, Sx2, Sx1, Sy1 As Integer
 
-        ' The layout scales with the paint clip rectangle, not the control size. Refresh in
-        ' AktuAnzeige invalidates the whole picture, so in that case both agree.
-        W = e.ClipRectangle.Width
-        H = e.ClipRectangle.Height
+        ' The layout scales with the control's client size, so a partial repaint draws the same
+        ' chart as a full one.
+        W = PicAuswHis.ClientSize.Width
+        H = PicAuswHis.ClientSize.Height
         BreiteG = CInt(W * 0.4)
         BreiteB = CInt(W * 0.99)
         Sx1 = CInt(W * 0.02)
@@ -372,7 +372,7 @@ Public Class FormAuswStatistikHis
         Sx1 += MEASURE.Width
 
         If Bx >= 7 Then
-            OT2 = HisAusw(MNr).unterUT / HisAusw(MNr).NGesamt
+            If HisAusw(MNr).NGesamt <> 0 Then OT2 = HisAusw(MNr).unterUT / HisAusw(MNr).NGesamt Else OT2 = 0
 
             e.Graphics.DrawString("<< " & Me.Text2, Font1, Brushes.Black, Sx, DStriche + 0 * Bx)
             Asstr = CStr(HisAusw(MNr).unterUT)
@@ -386,7 +386,7 @@ Public Class FormAuswStatistikHis
             UT = OT
             OT += UT1
             For i = 1 To Val(MIni(MNr, 18))
-                OT2 = HisKlasseAusw(MNr, i) / HisAusw(MNr).NGesamt
+                If HisAusw(MNr).NGesamt <> 0 Then OT2 = HisKlasseAusw(MNr, i) / HisAusw(MNr).NGesamt Else OT2 = 0
                 Asstr = CStr(i)
                 MEASURE = e.Graphics.MeasureString(Asstr, Font1)
                 ' The class number is right-aligned to Sx1, which was widened by the width of
@@ -402,7 +402,7 @@ Public Class FormAuswStatistikHis
                 UT = OT
                 OT += UT1
             Next i
-            OT2 = HisAusw(MNr).ueberOT / HisAusw(MNr).NGesamt
+            If HisAusw(MNr).NGesamt <> 0 Then OT2 = HisAusw(MNr).ueberOT / HisAusw(MNr).NGesamt Else OT2 = 0
             ' After the class loop, i holds N + 1, the value at which the For exits. That puts the
             ' above-limit row in the slot below the last class, matching the red bar.
             e.Graphics.DrawString(">> " & Me.Text3, Font1, Brushes.Black, Sx, DStriche + i * Bx)
@@ -426,13 +426,13 @@ Public Class FormAuswStatistikHis
         LblZeitBisWert.Text = HisAusw(MNr).EndDatTime
         LblGesamtWert.Text = HisAusw(MNr).NGesamt
         LblGesamtProz.Text = "100,00%"
-        OT2 = HisAusw(MNr).Gut / HisAusw(MNr).NGesamt
+        If HisAusw(MNr).NGesamt <> 0 Then OT2 = HisAusw(MNr).Gut / HisAusw(MNr).NGesamt Else OT2 = 0
         LblGutProz.Text = Format(OT2 * 100, "0.00") & "%"
         LblGutWert.Text = HisAusw(MNr).Gut
-        OT2 = HisAusw(MNr).Ausschuss / HisAusw(MNr).NGesamt
+        If HisAusw(MNr).NGesamt <> 0 Then OT2 = HisAusw(MNr).Ausschuss / HisAusw(MNr).NGesamt Else OT2 = 0
         LblAusschussProz.Text = Format(OT2 * 100, "0.00") & "%"
         LblAusschussWert.Text = HisAusw(MNr).Ausschuss
-        OT2 = HisAusw(MNr).Nacharbeit / HisAusw(MNr).NGesamt
+        If HisAusw(MNr).NGesamt <> 0 Then OT2 = HisAusw(MNr).Nacharbeit / HisAusw(MNr).NGesamt Else OT2 = 0
         LblNachProz.Text = Format(OT2 * 100, "0.00") & "%"
         LblNachWert.Text = HisAusw(MNr).Nacharbeit
 
@@ -452,6 +452,9 @@ Public Class FormAuswStatistikHis
             LblMaxWert.Text = Format(Val(MIni(MNr, 4)) + HisAusw(MNr).max, FStr)
             LblMinWert.Text = Format(Val(MIni(MNr, 4)) + HisAusw(MNr).min, FStr)
         End If
+        hist1.Dispose()
+        Font1.Dispose()
+        myFormat.Dispose()
     End Sub
 
 
@@ -800,7 +803,11 @@ Public Class FormAuswStatistikHis
             g.DrawString(Einheit(CInt(MIni(MNr, 5))), hist4, br1, YPos + 5, 160 + koord.Height * 24)
         End If
 
-
+        pen1.Dispose()
+        hist2.Dispose()
+        hist3.Dispose()
+        hist4.Dispose()
+        hist5.Dispose()
     End Sub
 
     ''' <summary>
@@ -954,7 +961,7 @@ Public Class FormAuswStatistikHis
         Sx1 += MEASURE.Width
 
         If Bx >= 7 Then
-            OT2 = HisAusw(MNr).unterUT / HisAusw(MNr).NGesamt
+            If HisAusw(MNr).NGesamt <> 0 Then OT2 = HisAusw(MNr).unterUT / HisAusw(MNr).NGesamt Else OT2 = 0
 
             e.Graphics.DrawString("<< " & Me.Text2, Font1, Brushes.Black, Sx + XOffset, DStriche + 0 * Bx + YOffset)
             Asstr = CStr(HisAusw(MNr).unterUT)
@@ -968,7 +975,7 @@ Public Class FormAuswStatistikHis
             UT = OT
             OT += UT1
             For i = 1 To Val(MIni(MNr, 18))
-                OT2 = HisKlasseAusw(MNr, i) / HisAusw(MNr).NGesamt
+                If HisAusw(MNr).NGesamt <> 0 Then OT2 = HisKlasseAusw(MNr, i) / HisAusw(MNr).NGesamt Else OT2 = 0
                 Asstr = CStr(i)
                 MEASURE = e.Graphics.MeasureString(Asstr, Font1)
                 e.Graphics.DrawString(i, Font1, Brushes.Black, Sx1 - MEASURE.Width + XOffset, DStriche + i * Bx + YOffset)
@@ -982,7 +989,7 @@ Public Class FormAuswStatistikHis
                 UT = OT
                 OT += UT1
             Next i
-            OT2 = HisAusw(MNr).ueberOT / HisAusw(MNr).NGesamt
+            If HisAusw(MNr).NGesamt <> 0 Then OT2 = HisAusw(MNr).ueberOT / HisAusw(MNr).NGesamt Else OT2 = 0
             e.Graphics.DrawString(">> " & Me.Text3, Font1, Brushes.Black, Sx + XOffset, DStriche + i * Bx + YOffset)
             Asstr = CStr(HisAusw(MNr).ueberOT)
             MEASURE = e.Graphics.MeasureString(Asstr, Font1)
@@ -995,7 +1002,9 @@ Public Class FormAuswStatistikHis
 
         End If
 
-
+        hist1.Dispose()
+        Font1.Dispose()
+        myFormat.Dispose()
     End Sub
 
 End Class

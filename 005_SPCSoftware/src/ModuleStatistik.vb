@@ -939,8 +939,7 @@ Or RKSTP(MNr, RK(MNr).AktSTPNr).xq < Val(MIni(MNr, 10)) Then
         lngDLLStr = Nothing
     End Function
     ''' <summary>
-    ''' With NGesamt = 0 the floating division yields NaN rather than raising. MIni(MNr, 2) = 2
-    ''' hides the rework and detail lines.
+    ''' With NGesamt = 0 the shares show 0. MIni(MNr, 2) = 2 hides the rework and detail lines.
     ''' </summary>
     Public Function AnzeigeHisDaten(ByVal i As Integer, ByVal MNr As Integer) As String
         ' Einzelwertdaten anzeigen
@@ -960,16 +959,16 @@ Or RKSTP(MNr, RK(MNr).AktSTPNr).xq < Val(MIni(MNr, 10)) Then
 
         AnzStr = AnzStr & Format(1, "0.00%") & vbTab & " " & lngDLLStr.loadtext(1813) & "  " & His(MNr).NGesamt
         AnzStr = AnzStr & vbNewLine
-        d1 = His(MNr).Gut / His(MNr).NGesamt
+        If His(MNr).NGesamt <> 0 Then d1 = His(MNr).Gut / His(MNr).NGesamt Else d1 = 0
         AnzStr = AnzStr & FuehrendeLeerzeichenProzent(d1 * 100)
         AnzStr = AnzStr & Format(d1, "0.00%") & vbTab & " " & lngDLLStr.loadtext(1814) & "  " & His(MNr).Gut
         AnzStr = AnzStr & vbNewLine
-        d1 = His(MNr).Ausschuss / His(MNr).NGesamt
+        If His(MNr).NGesamt <> 0 Then d1 = His(MNr).Ausschuss / His(MNr).NGesamt Else d1 = 0
         AnzStr = AnzStr & FuehrendeLeerzeichenProzent(d1 * 100)
         AnzStr = AnzStr & Format(d1, "0.00%") & vbTab & " " & lngDLLStr.loadtext(1815) & "  " & His(MNr).Ausschuss
         AnzStr = AnzStr & vbNewLine
         If MIni(MNr, 2) <> 2 Then
-            d1 = His(MNr).Nacharbeit / His(MNr).NGesamt
+            If His(MNr).NGesamt <> 0 Then d1 = His(MNr).Nacharbeit / His(MNr).NGesamt Else d1 = 0
             AnzStr = AnzStr & FuehrendeLeerzeichenProzent(d1 * 100)
             AnzStr = AnzStr & Format(d1, "0.00%") & vbTab & " " & lngDLLStr.loadtext(1816) & "  " & His(MNr).Nacharbeit
             AnzStr = AnzStr & vbNewLine
@@ -1034,26 +1033,26 @@ Or RKSTP(MNr, RK(MNr).AktSTPNr).xq < Val(MIni(MNr, 10)) Then
         AnzStr = AnzStr & vbNewLine
         AnzStr = AnzStr & Format(1, "0.00%") & vbTab & " " & lngDLLStr.loadtext(1913) & "  " & His(MNr).NGesamt
         AnzStr = AnzStr & vbNewLine
-        d1 = GsTeilGUT / His(MNr).NGesamt
+        If His(MNr).NGesamt <> 0 Then d1 = GsTeilGUT / His(MNr).NGesamt Else d1 = 0
         AnzStr = AnzStr & FuehrendeLeerzeichenProzent(d1 * 100)
         AnzStr = AnzStr & Format(d1, "0.00%") & vbTab & " " & lngDLLStr.loadtext(1915) & "  " & GsTeilGUT
         AnzStr = AnzStr & vbNewLine
-        d1 = (His(MNr).NGesamt - GsTeilGUT) / His(MNr).NGesamt
+        If His(MNr).NGesamt <> 0 Then d1 = (His(MNr).NGesamt - GsTeilGUT) / His(MNr).NGesamt Else d1 = 0
         AnzStr = AnzStr & FuehrendeLeerzeichenProzent(d1 * 100)
         AnzStr = AnzStr & Format(d1, "0.00%") & vbTab & " " & lngDLLStr.loadtext(1941) & "  " & His(MNr).NGesamt - GsTeilGUT
         AnzStr = AnzStr & vbNewLine
         AnzStr = AnzStr & vbNewLine
         AnzStr = AnzStr & lngDLLStr.loadtext(1942) & MNr & vbTab
         AnzStr = AnzStr & vbNewLine
-        d1 = His(MNr).Gut / His(MNr).NGesamt
+        If His(MNr).NGesamt <> 0 Then d1 = His(MNr).Gut / His(MNr).NGesamt Else d1 = 0
         AnzStr = AnzStr & FuehrendeLeerzeichenProzent(d1 * 100)
         AnzStr = AnzStr & Format(d1, "0.00%") & vbTab & " " & lngDLLStr.loadtext(1915) & "  " & His(MNr).Gut
         AnzStr = AnzStr & vbNewLine
-        d1 = His(MNr).Ausschuss / His(MNr).NGesamt
+        If His(MNr).NGesamt <> 0 Then d1 = His(MNr).Ausschuss / His(MNr).NGesamt Else d1 = 0
         AnzStr = AnzStr & FuehrendeLeerzeichenProzent(d1 * 100)
         AnzStr = AnzStr & Format(d1, "0.00%") & vbTab & " " & lngDLLStr.loadtext(1916) & "  " & His(MNr).Ausschuss
         AnzStr = AnzStr & vbNewLine
-        d1 = His(MNr).Nacharbeit / His(MNr).NGesamt
+        If His(MNr).NGesamt <> 0 Then d1 = His(MNr).Nacharbeit / His(MNr).NGesamt Else d1 = 0
         AnzStr = AnzStr & FuehrendeLeerzeichenProzent(d1 * 100)
         AnzStr = AnzStr & Format(d1, "0.00%") & vbTab & " " & lngDLLStr.loadtext(1917) & "  " & His(MNr).Nacharbeit
         AnzStr = AnzStr & vbNewLine
