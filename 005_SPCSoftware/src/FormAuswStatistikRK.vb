@@ -204,10 +204,10 @@ Public Class FormAuswStatistikRK
         Dim UNTERGrenzeX, UNTERGrenzeY, YobereKorrektur, YuntereKorrektur, YQuerGrenze As Int32
         Dim XAchsenMode, XdMaxPos, XAchsenPos As Int32
 
-        ' The size comes from the clip rectangle. After Refresh() this covers the whole picture
-        ' box, so the chart scales to the control.
-        Dim XAchsenBreite As Int32 = e.ClipRectangle.Width               ' Breite der Zeichenflaeche ermitteln
-        Dim XAchsenLaenge As Int32 = e.ClipRectangle.Height              ' Hoehe der Zeichenflaeche ermitteln
+        ' The size comes from the client area of the picture box, so the chart scales to the
+        ' control.
+        Dim XAchsenBreite As Int32 = PicAuswRK.ClientSize.Width          ' Breite der Zeichenflaeche ermitteln
+        Dim XAchsenLaenge As Int32 = PicAuswRK.ClientSize.Height         ' Hoehe der Zeichenflaeche ermitteln
 
         Dim BoxX As Int32 = XAchsenBreite * 0.066666                     ' linker Rand des Diagramms
         Dim Flag As Int32 = 1
@@ -529,6 +529,9 @@ Public Class FormAuswStatistikRK
             End If
         Next
 
+        newFont.Dispose()
+        pensw.Dispose()
+        pensy.Dispose()
     End Sub
 #End Region
 
@@ -888,6 +891,11 @@ Public Class FormAuswStatistikRK
         g.DrawString(Zeile, MeinFont, MeinBrush, PrintModeTrennwert - TextSize.Width, 160 + TextSize.Height * 22)
         g.DrawString(Einheit(MIni(MNr, 5)), MeinFont, MeinBrush, PrintModeTrennwert + 5, 160 + TextSize.Height * 22)
 
+        MeinPen.Dispose()
+        MeinFontBoldunderline.Dispose()
+        MeinFontBold.Dispose()
+        MeinFont.Dispose()
+        FontLabelStringMerkmalnr9.Dispose()
     End Sub
 
 
