@@ -35,9 +35,9 @@ Public Class FormAuswahlDiscriptor
 
             If ComboBoxInterface.Text <> "" Then
                 PrivINI = GetPrivINI(foundFile, "Interface", NationKenn, "")
-                ' This is a substring match, so the first file in GetFiles order whose label
-                ' contains the typed text wins. The loop then stops.
-                If InStr(PrivINI, ComboBoxInterface.Text) <> 0 Then
+                ' The typed text has to equal one whole entry of the ";"-separated list, and the
+                ' first file in GetFiles order that has it wins. The loop then stops.
+                If InStr(";" & PrivINI & ";", ";" & ComboBoxInterface.Text & ";") <> 0 Then
                     ComboBoxDiscriptor.Text = DiscriptorName
                     Exit For
                 End If
@@ -62,9 +62,9 @@ Public Class FormAuswahlDiscriptor
 
             If ComboBoxArtikel.Text <> "" Then
                 INI_Value = GetPrivINI(foundFile, "Interface", "Artikelnr", "")
-                ' The typed text only has to appear somewhere in the ";"-separated list, so a
-                ' partial article number can match the wrong descriptor.
-                If InStr(INI_Value, ComboBoxArtikel.Text) <> 0 Then
+                ' The typed text has to equal one whole entry of the ";"-separated list, so a
+                ' partial article number matches no descriptor.
+                If InStr(";" & INI_Value & ";", ";" & ComboBoxArtikel.Text & ";") <> 0 Then
                     ComboBoxDiscriptor.Text = DiscriptorName
                     Exit For
                 End If
