@@ -369,6 +369,18 @@ Partial Public Class FormMerkmalsdaten
 
     End Sub
 
+    Private Sub TxtNennmass_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtNennmass.LostFocus
+
+        WertPruefen(TxtNennmass, 4)
+
+    End Sub
+
+    Private Sub TxtOffset_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtOffset.LostFocus
+
+        WertPruefen(TxtOffset, 28)
+
+    End Sub
+
     Private Sub TxtOT_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles TxtOT.LostFocus
 
         WertPruefen(TxtOT, 7)
