@@ -339,6 +339,9 @@ Partial Public Class FormMessen
 			' This runs for every row, including rows with no stored reading.
 			CellTagAuswerten(i)
 		Next
+		' When the last row holds a stored reading, the first unmeasured row is taken, as after
+		' measuring the last row.
+		If j >= DataGridViewMW.RowCount Then j = SucheNichtgemessenesMerkmal()
 		
 		If j < DataGridViewMW.RowCount Then
 			LblBedienertext.Text = MIni(DataGridViewMW.Rows(j).Cells(1).Value, 23)
