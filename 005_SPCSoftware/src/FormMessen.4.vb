@@ -159,6 +159,7 @@ Partial Public Class FormMessen
           Try
             ' Multi display shows the image of the row just measured (LastRowMerk). Single display
             ' shows the next row's image.
+            If PBox6.Image IsNot Nothing Then PBox6.Image.Dispose()
             PBox6.Image = Image.FromFile(MIni(CInt(CSng(DataGridViewMW.Rows(LastRowMerk).Cells(1).Value)), 27))
           Catch ex As Exception
             PBox6.Image = Nothing
@@ -167,6 +168,7 @@ Partial Public Class FormMessen
           ' CInt(True) is -1, and 3 And -1 = 3, so the image loads only when entry 21 equals 1.
           If (3 And CInt(Val(MIni(CInt(DataGridViewMW.Rows(AktRowMerk).Cells(1).Value), 21)) = 1)) Then
             Try
+              If PBoxBig.Image IsNot Nothing Then PBoxBig.Image.Dispose()
               PBoxBig.Image = Image.FromFile(MIni(CInt(CSng(DataGridViewMW.Rows(AktRowMerk).Cells(1).Value)), 27))
             Catch ex As Exception
               PBoxBig.Image = Nothing
