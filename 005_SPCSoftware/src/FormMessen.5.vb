@@ -378,7 +378,7 @@ Partial Public Class FormMessen
             Exit Sub
         End If
 
-        If e.ColumnIndex = 6 And Val(MIni(DataGridViewMW.Rows(AktRowMerk).Cells(1).Value, 22)) = 18 And Not DataGridViewMW.Rows(e.RowIndex).Cells(6).ReadOnly = True Then
+        If e.ColumnIndex = 6 And Val(MIni(DataGridViewMW.Rows(e.RowIndex).Cells(1).Value, 22)) = 18 And Not DataGridViewMW.Rows(e.RowIndex).Cells(6).ReadOnly = True Then
             ' abfrage ob messwerte erfasst und Status zutreffend ist
             AktRowMerk = e.RowIndex
 
@@ -421,6 +421,7 @@ Partial Public Class FormMessen
         If Mulitanzeige = True Then
             ' Paths of two characters or fewer count as no picture. A file that cannot be loaded
             ' clears the picture instead of raising.
+            If PBox6.Image IsNot Nothing Then PBox6.Image.Dispose()
             If Len(MIni(CSng(DataGridViewMW.Rows(e.RowIndex).Cells(1).Value), 27)) > 2 Then
 
                 ' Bildpfadabfrage
@@ -438,6 +439,7 @@ Partial Public Class FormMessen
 
                 ' Bildpfadabfrage
                 Try
+                    If PBoxBig.Image IsNot Nothing Then PBoxBig.Image.Dispose()
                     PBoxBig.Image = Image.FromFile(MIni(DataGridViewMW.Rows(e.RowIndex).Cells(1).Value, 27))
                 Catch ex As Exception
                     PBoxBig.Image = Nothing
