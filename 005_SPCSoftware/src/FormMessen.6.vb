@@ -138,6 +138,7 @@ Partial Public Class FormMessen
         AktuMultianzeige()
         Try
             ' The image path comes from column 27 of the feature's settings.
+            If PBoxBig.Image IsNot Nothing Then PBoxBig.Image.Dispose()
             PBoxBig.Image = System.Drawing.Image.FromFile(MIni(CInt(CSng(DataGridViewMW.Rows(LastRowMerk).Cells(1).Value)), 27))
         Catch ex As Exception
             PBoxBig.Image = Nothing 'wird dann auf Leerbild bereinigt
@@ -169,9 +170,11 @@ Partial Public Class FormMessen
         Mulitanzeige = Not Mulitanzeige
         AktuMultianzeige()
         Try
+            If PBox6.Image IsNot Nothing Then PBox6.Image.Dispose()
             PBox6.Image = System.Drawing.Image.FromFile(MIni(CInt(CSng(DataGridViewMW.Rows(LastRowMerk).Cells(1).Value)), 27))
             ' Both images are loaded in one Try. If the first load fails, the second is not
             ' attempted, and both boxes are cleared.
+            If PBoxBig.Image IsNot Nothing Then PBoxBig.Image.Dispose()
             PBoxBig.Image = System.Drawing.Image.FromFile(MIni(CInt(CSng(DataGridViewMW.Rows(AktRowMerk).Cells(1).Value)), 27))
         Catch ex As Exception
             PBox6.Image = Nothing 'wird dann auf Leerbild bereinigt
@@ -265,6 +268,7 @@ Partial Public Class FormMessen
         Mulitanzeige = False
         AktuMultianzeige()
         Try
+            If PBoxBig.Image IsNot Nothing Then PBoxBig.Image.Dispose()
             PBoxBig.Image = System.Drawing.Image.FromFile(MIni(CInt(CSng(DataGridViewMW.Rows(LastRowMerk).Cells(1).Value)), 27))
         Catch ex As Exception
             PBoxBig.Image = Nothing 'wird dann auf Leerbild bereinigt
@@ -322,6 +326,7 @@ Partial Public Class FormMessen
             If Me.Tag = "Abbruch" Then
                 Me.Tag = Nothing 'Initialisieren des Tag des Messformulares
                 Me.Close()
+                Exit Sub
             End If
             DataGridViewMW.EditMode = DataGridViewEditMode.EditOnKeystrokeOrF2 'alle Zellen editierbar
             ' AktRowMerk is 0 here, so the channel is set up for the feature in the first row.
