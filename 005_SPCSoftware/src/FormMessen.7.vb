@@ -84,6 +84,9 @@ Partial Public Class FormMessen
             ' When only some pages are printed, the page number in the footer starts at FromPage.
             If .PrintRange = Printing.PrintRange.SomePages Then
                 pageNr = .FromPage
+                PrintTeilAnfang = (.FromPage - 1) * STPTabMaxZ + 1
+                TabZAnz = Math.Min(TabZAnz - (PrintTeilAnfang - 1), (.ToPage - .FromPage + 1) * STPTabMaxZ)
+                PrintTeilEnde = PrintTeilAnfang - 1 + Math.Min(TabZAnz, STPTabMaxZ)
             Else
                 pageNr = 1
             End If
@@ -194,6 +197,10 @@ Partial Public Class FormMessen
         Else
             e.HasMorePages = False
         End If
+        myPen.Dispose()
+        bigfont.Dispose()
+        midfont.Dispose()
+        leerfont.Dispose()
     End Sub
 #End Region
 
