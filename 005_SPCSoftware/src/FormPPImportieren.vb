@@ -120,6 +120,7 @@ Public Class FormPPImportieren
         MkDir(Datenablagepath)
         On Error GoTo 0
         ' GetFiles throws if the Data folder next to the source folder does not exist.
+        If My.Computer.FileSystem.DirectoryExists(TmpPPName2) Then
         For Each FileI In My.Computer.FileSystem.GetFiles(TmpPPName2, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, PPName & ".*")
             Index = InStrRev(FileI.Replace("/", "\"), "\")
             If Index = 0 Then
@@ -129,6 +130,7 @@ Public Class FormPPImportieren
             End If
             My.Computer.FileSystem.CopyFile(FileI, Datenablagepath & "\" & TmpFileI, True)
         Next
+        End If
 
         Index = InStrRev(TmpPPName, "\")
         PPName = Mid(TmpPPName, Index + 1)
@@ -139,6 +141,7 @@ Public Class FormPPImportieren
         On Error Resume Next
         MkDir(Einzelwertpath)
         On Error GoTo 0
+        If My.Computer.FileSystem.DirectoryExists(TmpPPName2) Then
         For Each FileI In My.Computer.FileSystem.GetFiles(TmpPPName2, Microsoft.VisualBasic.FileIO.SearchOption.SearchTopLevelOnly, PPName & "_EW.*")
             Index = InStrRev(FileI.Replace("/", "\"), "\")
             If Index = 0 Then
@@ -148,6 +151,7 @@ Public Class FormPPImportieren
             End If
             My.Computer.FileSystem.CopyFile(FileI, Einzelwertpath & "\" & TmpFileI, True)
         Next
+        End If
 
         LblInfo.Text = Text6
         CmdImportieren.Enabled = False
@@ -173,6 +177,8 @@ Public Class FormPPImportieren
         ' Import is enabled only once a non-empty entry is selected.
         If TmpPPName <> "" Then
             CmdImportieren.Enabled = True
+        Else
+            CmdImportieren.Enabled = False
         End If
         LblInfo.Text = ""
 
