@@ -57,7 +57,7 @@ End Sub
 
         ' TmpPPName holds a plan clicked in the list but not yet selected; closing offers to adopt
         ' it as the current plan. Escape reaches here too, as CmdEnd is the CancelButton.
-        If Len(TmpPPName) > 0 Then
+        If Len(TmpPPName) > 0 AndAlso TmpPPName <> aktProjektFileName Then
 
             Dim Solldaspp As MsgBoxResult = MsgBox(TmpPPName & ": " & Text1, MsgBoxStyle.YesNo)
             If Solldaspp = MsgBoxResult.Yes Then
@@ -87,6 +87,7 @@ End Sub
         ' Clicking the form background drops the list choice and falls back to the current plan.
         DirPP()
         TmpPPName = aktProjektFileName
+        If PBoxTB.Image IsNot Nothing Then PBoxTB.Image.Dispose()
         Dim pfad As String = GetPrivINI(ProjektPath & "\" & TmpPPName & "\Project.ini", "Allgemeine Daten", "Pfad Teilebild", "")
         Try
             PBoxTB.Image = System.Drawing.Image.FromFile(pfad)
@@ -129,6 +130,7 @@ End Sub
     Private Sub ListBoxPP_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListBoxPP.Click
 
         TmpPPName = ListBoxPP.Text
+        If PBoxTB.Image IsNot Nothing Then PBoxTB.Image.Dispose()
         Dim pfad As String = GetPrivINI(ProjektPath & "\" & TmpPPName & "\Project.ini", "Allgemeine Daten", "Pfad Teilebild", "")
         Try
             PBoxTB.Image = System.Drawing.Image.FromFile(pfad)
@@ -158,7 +160,7 @@ End Sub
             Exit Sub
         End If
 
-        ' From here on every error is skipped, so a failed folder delete shows no message and the
+        ' From here on errors do not stop the routine; a failed folder delete is reported and the
         ' list is still reloaded.
         On Error Resume Next
         fs = CreateObject("Scripting.FileSystemObject")
@@ -166,15 +168,20 @@ End Sub
         DelResult = MsgBox(TmpPPName & ": " & Text2, MsgBoxStyle.YesNo)
         If DelResult = MsgBoxResult.Yes Then
             If TmpPPName <> aktProjektFileName Then
+                If PBoxTB.Image IsNot Nothing Then PBoxTB.Image.Dispose()
+                PBoxTB.Image = Nothing
+                Err.Clear()
                 fs.deletefolder(ProjektPath & "\" & TmpPPName)
-                'Löschen der Svd Datei im Einzelwertordner
-                If My.Computer.FileSystem.FileExists(Einzelwertpath & "\" & TmpPPName & "_EW.svd") Then
+                If Err.Number <> 0 Then
+                    MsgBox(TmpPPName & ": " & Err.Description, MsgBoxStyle.Exclamation)
+                ElseIf My.Computer.FileSystem.FileExists(Einzelwertpath & "\" & TmpPPName & "_EW.svd") Then 'Löschen der Svd Datei im Einzelwertordner
                     My.Computer.FileSystem.DeleteFile(Einzelwertpath & "\" & TmpPPName & "_EW.svd")
                 End If
             End If
             DirPP()
         End If
 
+        If PBoxTB.Image IsNot Nothing Then PBoxTB.Image.Dispose()
         PBoxTB.Image = Nothing
         LblSelektPP.Text = Nothing
         TmpPPName = ""
@@ -206,12 +213,12 @@ End Sub
         Dim fs
         fs = New Object
         fs = CreateObject("Scripting.FileSystemObject")
-        TmpPPName = InputBox(Text7 & TmpPPName & vbCrLf & vbCrLf & Text6)
+        TmpPPName = InputBox(Text7 & aktProjektFileName & vbCrLf & vbCrLf & Text6)
         ' The copy source is always the current plan, not the list selection; TmpPPName now holds
         ' the new name typed in.
         Dim SourcePP As String = ProjektPath & "\" & aktProjektFileName
         Dim DestPP As String = ProjektPath & "\" & TmpPPName
-        If SourcePP = DestPP Then
+        If SourcePP = DestPP Or Len(TmpPPName) < 1 OrElse My.Computer.FileSystem.DirectoryExists(DestPP) Then
             Dim mystyle As MsgBoxStyle = MsgBoxStyle.Exclamation
             Dim CopyResult As MsgBoxResult = MsgBox(Text8, mystyle)
         Else
@@ -243,6 +250,7 @@ End Sub
         LastAuftrag = ""
         LastPruefername = ""
         DirPP()
+        If PBoxTB.Image IsNot Nothing Then PBoxTB.Image.Dispose()
         Try
             PBoxTB.Image = System.Drawing.Image.FromFile(pfad)
             LblSelektPP.Text = TmpPPName
