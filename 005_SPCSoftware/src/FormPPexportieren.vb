@@ -53,7 +53,7 @@ Public Class FormPPexportieren
         Dim Delim As Integer
         Dim Antwort As MsgBoxResult
 
-        FolderBrowserDialog1.ShowDialog()
+        If FolderBrowserDialog1.ShowDialog() <> System.Windows.Forms.DialogResult.OK Then Exit Sub
         OriginalPfad = FolderBrowserDialog1.SelectedPath
         Delim = InStrRev(OriginalPfad.Replace("/", "\"), "\")
         DestFolder = OriginalPfad
