@@ -376,7 +376,7 @@ Module Modul_Definitionen
     Public ZumErstenMalFormMessen As Boolean
 
     'Sleep-API zum verzögern des Programms
-    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Long)
+    Public Declare Sub Sleep Lib "kernel32" (ByVal dwMilliseconds As Integer)
 
     'Variablen zur Erzeugung des CSV File
     Public CSVSeparator As String

@@ -450,10 +450,10 @@ int WritePrivateProfileSectionA(const char *section, const char *entries, const 
     return ok;
 }
 
-void Sleep(int64_t milliseconds)
+void Sleep(uint32_t milliseconds)
 {
     struct timespec t;
-    if (milliseconds <= 0) {
+    if (milliseconds == 0) {
         sched_yield();
         return;
     }
