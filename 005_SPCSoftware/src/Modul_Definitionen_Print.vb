@@ -123,6 +123,7 @@ Module Modul_Definitionen_Print
             localPoint = New Point(STPX1Tab, 35)
             Dim m_rect As New Rectangle(localPoint.X, localPoint.Y, EWX2Tab, 60)
             g.DrawImage(plogo, m_rect)
+            plogo.Dispose()
         Catch ex As Exception
         End Try
         '*************************************************************************************************
@@ -168,6 +169,10 @@ Module Modul_Definitionen_Print
         ' The underscores form a signature line half a line below the footer middle.
         TextSprung = g.MeasureString("___________________", PFont)
         g.DrawString("___________________", PFont, b, CSng(630), CSng(1095 + TextSprung.Height / 2))
+        greenpen.Dispose()
+        PFontTitel.Dispose()
+        PFont.Dispose()
+        PFontKundendaten.Dispose()
     End Sub
 
 End Module
