@@ -41,14 +41,14 @@ Module Modul_Ini_Datei
     Public Declare Function GetPrivateProfileSection Lib "kernel32" Alias "GetPrivateProfileSectionA" ( _
       ByVal lpAppName As String, _
       ByVal lpRetunedString As String, _
-      ByVal nSize As Long, _
-      ByVal lpFileName As String) As Long
+      ByVal nSize As Integer, _
+      ByVal lpFileName As String) As Integer
 
     Private Declare Function GetPrivateProfileInt Lib "kernel32" Alias "GetPrivateProfileIntA" ( _
     ByVal lpAppName As String, _
     ByVal lpKeyName As String, _
     ByVal nDefault As Integer, _
-    ByVal lpFileName As String) As Long
+    ByVal lpFileName As String) As Integer
 
     '************************************************************************************
     ' WritePrivateProfileSection
@@ -87,7 +87,6 @@ Module Modul_Ini_Datei
 
         Dim mystring As String
         mystring = New String(vbNullChar, 30000)
-        mystring = ""
 
         GetPrivSection = GetPrivateProfileSection(Section, mystring, Len(mystring), file)
     End Function
@@ -198,8 +197,7 @@ Module Modul_Ini_Datei
         Dim RetVal As String
         RetVal = New String(vbNullChar, 255)
 
-        cDef = cDef + vbNullChar
-        If GetPrivateProfileString(Section, key, cDef, RetVal, Len(RetVal), FilePath) > 0 Then
+        If GetPrivateProfileString(Section, key, cDef + vbNullChar, RetVal, Len(RetVal), FilePath) > 0 Then
             Return Left(RetVal, InStr(RetVal, vbNullChar) - 1)
         End If
 L0:
@@ -216,7 +214,7 @@ L0:
         RetVal = New String(vbNullChar, 255)
 
         Dim cDef As String
-        cDef = "0" + vbNullChar
+        cDef = CStr(def) + vbNullChar
 
         GetPrivateProfileString(Section, key, cDef, RetVal, Len(RetVal), FilePath)
 

@@ -278,7 +278,7 @@ int GetPrivateProfileStringA(const char *section, const char *key, const char *d
     return (int)result;
 }
 
-int64_t GetPrivateProfileSectionA(const char *section, char *buf, int64_t size, const char *file)
+int GetPrivateProfileSectionA(const char *section, char *buf, int size, const char *file)
 {
     ini_t f;
     char *path, *entry;
@@ -307,12 +307,12 @@ int64_t GetPrivateProfileSectionA(const char *section, char *buf, int64_t size, 
         }
     }
     ini_free(&f);
-    return (int64_t)list_end(&l);
+    return (int)list_end(&l);
 }
 
 /* The number at the start of the value (sign, and 0x / 0o / 0b prefixes as Windows reads them);
  * the default when the key is missing or empty, 0 when the value does not start with a number. */
-int64_t GetPrivateProfileIntA(const char *section, const char *key, int def, const char *file)
+int GetPrivateProfileIntA(const char *section, const char *key, int def, const char *file)
 {
     char buf[256], *p;
     int neg = 0, base = 10, d;
@@ -332,7 +332,7 @@ int64_t GetPrivateProfileIntA(const char *section, const char *key, int def, con
         if (d >= base) break;
         n = n * base + d;
     }
-    return (int64_t)(int32_t)(neg ? 0u - n : n);
+    return (int32_t)(neg ? 0u - n : n);
 }
 
 static void delete_section(ini_t *f, const char *section)
