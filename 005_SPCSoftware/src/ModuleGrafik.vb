@@ -163,10 +163,10 @@ Module ModuleGrafik
 		If oBereichNo <= AnzTeilungEW Then
 			uBereichNo = 1
 		Else
-			' Shows the last AnzTeilungEW - 1 entries. For example oBereichNo 120 with 50
-			' divisions draws 72 to 120, which is 49 dots. Shorter series start at 1, so index 0
+			' Shows the last AnzTeilungEW entries. For example oBereichNo 120 with 50
+			' divisions draws 71 to 120, which is 50 dots. Shorter series start at 1, so index 0
 			' is never drawn.
-			uBereichNo = oBereichNo - AnzTeilungEW + 2
+			uBereichNo = oBereichNo - AnzTeilungEW + 1
 		End If
 
 		For k = uBereichNo To oBereichNo
@@ -189,7 +189,7 @@ Module ModuleGrafik
 				If MultiAnzeige = True Then
 					EWyPos = BildAchseO - EWyPos
 				Else
-					EWyPos = OTUTitemStoY - EWyPos
+					EWyPos = OTUTitemStoY - EWyPos - (OT - UT) / 2 * xq
 				End If
 				EWyPos = EWyPos - DotRadius
 
@@ -207,6 +207,7 @@ Module ModuleGrafik
 			alteEWxPos = EWxPos
 			alteEWyPos = EWyPos
 		Next k
+		drawFont.Dispose()
 	End Sub
 
 
@@ -459,6 +460,8 @@ Module ModuleGrafik
 				UAUEGY = AktYPos
 			End If
 		Next Y
+		Farbe_Pen.Dispose()
+		Farbe_Pen_Strich_Rot.Dispose()
 
 	End Sub
 
