@@ -40,7 +40,11 @@ Module ModuleSerielleSchnittstelle
 
             Select Case StopBit
                 Case "0"
-                    MDIParent1.SerialPort1.StopBits = System.IO.Ports.StopBits.None
+                    ' The port does not accept no stop bits; the previous setting then stays.
+                    Try
+                        MDIParent1.SerialPort1.StopBits = System.IO.Ports.StopBits.None
+                    Catch ex As ArgumentOutOfRangeException
+                    End Try
                 Case "1"
                     MDIParent1.SerialPort1.StopBits = System.IO.Ports.StopBits.One
                 Case "1.5"
@@ -82,6 +86,7 @@ Module ModuleSerielleSchnittstelle
 
                 Try
                     MDIParent1.SerialPort1.Open()
+                    ret = True
                 Catch ex As Exception
                     ' An open failure is only reported, not rethrown, so the port stays closed.
                     ' With COMPort 3 the message starts "COM3: " and the hint follows on a second
@@ -90,6 +95,7 @@ Module ModuleSerielleSchnittstelle
                 End Try
             End If
         End If
+        InitSeriellPort = ret
     End Function
 
 End Module
