@@ -229,7 +229,7 @@ Module ModuleStatistik
         D4(5) = "2,089"
         D4(6) = "1,97"
         D4(7) = "1,882"
-        D4(8) = "1.815"
+        D4(8) = "1,815"
         D4(9) = "1,761"
         D4(10) = "1,716"
         D4(11) = "1,679"
@@ -663,7 +663,7 @@ Or RKSTP(MNr, RK(MNr).AktSTPNr).xq < Val(MIni(MNr, 10)) Then
         ' und die klassen
         'die statistikzähler werden emglichst gespart für klassen
         For i = 0 To 49
-            For N = 0 To MaxAnzSTP
+            For N = 0 To MaxHisKlassen
                 BakHisKlasse(i, N) = HisKlasse(i, N)
             Next N
             BakHis(i) = His(i)
@@ -690,7 +690,7 @@ Or RKSTP(MNr, RK(MNr).AktSTPNr).xq < Val(MIni(MNr, 10)) Then
         ' und die stati,sktik klassen
         'die statistikzähler werden emglichst gespart für klassen
         For i = 0 To 49
-            For N = 0 To MaxAnzSTP
+            For N = 0 To MaxHisKlassen
                 HisKlasse(i, N) = BakHisKlasse(i, N)
             Next N
             His(i) = BakHis(i)
