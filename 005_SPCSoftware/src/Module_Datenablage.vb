@@ -206,9 +206,8 @@ Module Module_Datenablage
         ElseIf AllgDFQDatenablage Then
             dateiname = AllgPfadDatenablage & "\" & aktProjektFileName & ".dfq"
         End If
-        ' Errors from here on are skipped. A missing TempEinzelwerte entry or an unopened file
-        ' gives no message and the loop carries on.
-        On Error Resume Next
+        ' Errors from here on close the file and are passed on to the caller.
+        On Error GoTo Fehler
 
 
         FileOpen(1, dateiname, OpenMode.Append)
@@ -277,7 +276,12 @@ Module Module_Datenablage
         End If
 
         FileClose(1)
+        Exit Sub
 
+Fehler:
+        Dim Ausnahme As Exception = Err.GetException()
+        FileClose(1)
+        Throw Ausnahme
 
     End Sub
 
@@ -299,9 +303,9 @@ Module Module_Datenablage
             dateiname = AllgPfadDatenablage & "\" & aktProjektFileName & ".dfq"
         End If
 
-        ' Every runtime error from here on is skipped, including a failed FileOpen. The Print and
-        ' FileClose calls that follow then fail without notice too.
-        On Error Resume Next
+        ' Every runtime error from here on, including a failed FileOpen, closes the file and is
+        ' passed on to the caller.
+        On Error GoTo Fehler
 
 
         ' The header is written only when the file is new. An existing file is left untouched and
@@ -416,6 +420,12 @@ Module Module_Datenablage
             FileClose(1)
 
         End If
+        Exit Sub
+
+Fehler:
+        Dim Ausnahme As Exception = Err.GetException()
+        FileClose(1)
+        Throw Ausnahme
     End Sub
 
 End Module
