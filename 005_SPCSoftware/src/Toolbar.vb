@@ -20,11 +20,11 @@ Public Class Toolbar
     'Structs needed as parameters
     Private Structure APPBARDATA
         Public cbSize As Integer
-        Public hwnd As Integer
+        Public hwnd As IntPtr
         Public uCallbackMessage As Integer
         Public uEdge As Integer
         Public rc As RECT
-        Public lParam As Integer
+        Public lParam As IntPtr
         ' message specific 
     End Structure
 
@@ -52,14 +52,15 @@ Public Class Toolbar
         Dim X As APPBARDATA
         Dim lngResult As Integer
         X = New APPBARDATA
-        lngResult = apiSHAppBarMessage(ABM_GETSTATE, Nothing)
+        X.cbSize = System.Runtime.InteropServices.Marshal.SizeOf(GetType(APPBARDATA))
+        lngResult = apiSHAppBarMessage(ABM_GETSTATE, X)
         If kOnTop Then
             If lngResult = 0 Or lngResult = 1 Then
                 lngResult = ABS_ONTOP
                 ' Setting only the on-top bit also clears autohide.
-                X.lParam = lngResult
+                X.lParam = New IntPtr(lngResult)
                 apiSHAppBarMessage(ABM_SETSTATE, X)
-                lngResult = apiSHAppBarMessage(ABM_GETSTATE, Nothing)
+                lngResult = apiSHAppBarMessage(ABM_GETSTATE, X)
                 If lngResult = 0 Or lngResult = 1 Then
                     lngResult = 0
                     Return lngResult
@@ -71,12 +72,12 @@ Public Class Toolbar
             If lngResult = 2 Or lngResult = 3 Then
                 lngResult = 1
                 ' Setting only the autohide bit clears on-top and turns autohide on.
-                X.lParam = lngResult
+                X.lParam = New IntPtr(lngResult)
                 apiSHAppBarMessage(ABM_SETSTATE, X)
                 SendKeys.Flush()
                 Threading.Thread.Sleep(0)
                 ' The state is read again so the result reflects what the shell actually applied.
-                lngResult = apiSHAppBarMessage(ABM_GETSTATE, Nothing)
+                lngResult = apiSHAppBarMessage(ABM_GETSTATE, X)
                 If lngResult = 2 Or lngResult = 3 Then
                     lngResult = 0
                     Return lngResult
@@ -97,8 +98,11 @@ Public Class Toolbar
         ' CreateSubKey opens the key if it already exists, so repeat calls do not fail.
         key = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\ObriNix\Collapse\Toolbar")
 
-        lngResult = apiSHAppBarMessage(ABM_GETSTATE, Nothing)
+        Dim X As New APPBARDATA
+        X.cbSize = System.Runtime.InteropServices.Marshal.SizeOf(GetType(APPBARDATA))
+        lngResult = apiSHAppBarMessage(ABM_GETSTATE, X)
         key.SetValue("Status", lngResult.ToString)
+        key.Close()
 
         Return lngResult
     End Function
@@ -109,7 +113,9 @@ Public Class Toolbar
         key = Microsoft.Win32.Registry.CurrentUser.CreateSubKey("Software\ObriNix\Collapse\Toolbar")
         ' The value is stored as a string. If it was never written, GetValue gives Nothing, which
         ' converts to 0.
-        Return key.GetValue("Status")
+        Dim value As Object = key.GetValue("Status")
+        key.Close()
+        Return value
 
     End Function
 End Class

@@ -5,18 +5,19 @@
  * returns the state that the last ABM_SETSTATE set, 0 at first. Other messages do nothing and return 0.
  */
 #include <stddef.h>
+#include <stdint.h>
 
 #define ABM_GETSTATE 0x4
 #define ABM_SETSTATE 0xA
 
-/* APPBARDATA as Toolbar.vb lays it out: all fields 32 bits. */
+/* APPBARDATA as Toolbar.vb lays it out: the window handle and lParam pointer-sized, the rest 32 bits. */
 typedef struct {
     int cbSize;
-    int hwnd;
+    void *hwnd;
     int uCallbackMessage;
     int uEdge;
     int rc[4];
-    int lParam;
+    intptr_t lParam;
 } APPBARDATA;
 
 static int state;
@@ -27,7 +28,7 @@ int SHAppBarMessage(int message, APPBARDATA *data)
     case ABM_GETSTATE:
         return state;
     case ABM_SETSTATE:
-        if (data) state = data->lParam;
+        if (data) state = (int)data->lParam;
         return 1;
     default:
         return 0;
