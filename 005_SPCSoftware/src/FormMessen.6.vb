@@ -73,6 +73,9 @@ Partial Public Class FormMessen
     End Sub
     'Grafikdarstellung
     Private Sub PBoxEW_Paint(ByVal sender As Object, ByVal e As PaintEventArgs) Handles PBoxBig.Paint
+        ' The charts take their size from the clip rectangle, so a partial repaint passes the whole
+        ' box, as in the other picture boxes below.
+        e = New PaintEventArgs(e.Graphics, PBoxBig.ClientRectangle)
         ' Column 2 = 1 marks a variable feature. For any other value, for example 2 for
         ' attributive, only the overall statistics are drawn.
         If MIni(CInt(CSng(DataGridViewMW.Rows(LastRowMerk).Cells(1).Value)), 2) = 1 Then 'wenn von attributiv auf variabel umkonfiguriert, in Formular_Activated folgende Anweisung ausführen
@@ -190,6 +193,7 @@ Partial Public Class FormMessen
         Call AktuPBox()
     End Sub
     Private Sub PBox1_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PBox1.Paint
+        e = New PaintEventArgs(e.Graphics, PBox1.ClientRectangle)
         If MIni(CInt(CSng(DataGridViewMW.Rows(LastRowMerk).Cells(1).Value)), 2) = 1 Then 'wenn von attributiv auf variabel umkonfiguriert, in Formular_Activated folgende Anweisung ausführen
             Call MKPicEWFormular(e, CInt(CSng(DataGridViewMW.Rows(LastRowMerk).Cells(1).Value)), DataGridViewMW.Rows(LastRowMerk).Cells(3).Value, DataGridViewMW.Rows(LastRowMerk).Cells(4).Value, DataGridViewMW.Rows(LastRowMerk).Cells(5).Value, STPTabMaxZ)
         End If
@@ -205,6 +209,7 @@ Partial Public Class FormMessen
     End Sub
 
     Private Sub PBox2_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PBox2.Paint
+        e = New PaintEventArgs(e.Graphics, PBox2.ClientRectangle)
         If MIni(CInt(CSng(DataGridViewMW.Rows(LastRowMerk).Cells(1).Value)), 2) = 1 Then 'wenn von attributiv auf variabel umkonfiguriert, in Formular_Activated folgende Anweisung ausführen
             Call MKPicRKFormular(e, CInt(CSng(DataGridViewMW.Rows(LastRowMerk).Cells(1).Value)))
         End If
@@ -219,6 +224,7 @@ Partial Public Class FormMessen
         Call AktuPBox()
     End Sub
     Private Sub PBox3_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PBox3.Paint
+        e = New PaintEventArgs(e.Graphics, PBox3.ClientRectangle)
         If MIni(CInt(CSng(DataGridViewMW.Rows(LastRowMerk).Cells(1).Value)), 2) = 1 Then 'wenn von attributiv auf variabel umkonfiguriert, in Formular_Activated folgende Anweisung ausführen
             Call MKPicHisFormular(e, CInt(CSng(DataGridViewMW.Rows(LastRowMerk).Cells(1).Value)))
         End If
@@ -243,6 +249,7 @@ Partial Public Class FormMessen
         Call AktuPBox()
     End Sub
     Private Sub PBox4_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PBox4.Paint
+        e = New PaintEventArgs(e.Graphics, PBox4.ClientRectangle)
         Call MKPicGesStatFormular(e, CInt(CSng(DataGridViewMW.Rows(LastRowMerk).Cells(1).Value)), GesStatStatus)
     End Sub
 
@@ -254,6 +261,7 @@ Partial Public Class FormMessen
         Call AktuPBox()
     End Sub
     Private Sub PBox5_Paint(ByVal sender As Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles PBox5.Paint
+        e = New PaintEventArgs(e.Graphics, PBox5.ClientRectangle)
         If MIni(CInt(CSng(DataGridViewMW.Rows(LastRowMerk).Cells(1).Value)), 2) = 1 Then 'wenn von attributiv auf variabel umkonfiguriert, in Formular_Activated folgende Anweisung ausführen
             If DataGridViewMW.Rows(LastRowMerk).Cells(8).Tag = 0 Then
                 Call MKPicSaeuleFormular(e, CInt(CSng(DataGridViewMW.Rows(LastRowMerk).Cells(1).Value)), 0, DataGridViewMW.Rows(LastRowMerk).Cells(8).Tag)
