@@ -133,6 +133,9 @@ Public Class EinstellungenTests
         Aufrufen(Verwaltung, "ZeigeDescriptor", "demomode.dcp")
         Dim Auswahl As New FormAuswahlDiscriptor
         Aufrufen(Auswahl, "FormAuswahlDiscriptor_Load", Nothing, EventArgs.Empty)
+        ' Only a whole entry of the list selects: a part of an article number selects nothing.
+        Auswahl.ComboBoxArtikel.Text = "4711"
+        Assert.Equal("", Auswahl.ComboBoxDiscriptor.Text)
         Auswahl.ComboBoxArtikel.Text = "4711-2"
         Assert.Equal("Messuhr", Verwaltung.Tag)
         Aufrufen(Verwaltung, "ZeigeDescriptor", Verwaltung.Tag & Discriptorextension)

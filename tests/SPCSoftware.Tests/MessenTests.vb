@@ -51,6 +51,8 @@ Public Class MessenTests
         PlanAnlegen(2)
         Dim Fenster = MessenOeffnen()
         Assert.Equal(4, Fenster.DataGridViewMW.RowCount)
+        ' Before the first value the histogram text shows shares of 0.
+        Assert.Contains("0.00%" & vbTab & " " & lngDLL.loadtext(1814), AnzeigeHisDaten(1, 1))
 
         Eintippen(Fenster, 0, "10.05")
         Eintippen(Fenster, 1, "20.09")
@@ -136,6 +138,16 @@ Public Class MessenTests
         IO.File.Delete(ProjektPath & "\" & DefaultProjekt & "\ZWEinzel.Dat")
         MessenOeffnen().Dispose()
         Assert.False(AlteStichprobe)
+
+        ' A kept sample whose last row is measured goes on at the first unmeasured row.
+        Fenster = MessenOeffnen()
+        Eintippen(Fenster, 3, "20.01")
+        MesswerteZwischenSpeichern()
+        Fenster.Dispose()
+        Fenster = MessenOeffnen()
+        Assert.Equal("20.01", Fenster.DataGridViewMW.Rows(3).Cells(6).Value)
+        Assert.Equal(0, AktRowMerk)
+        Fenster.Dispose()
     End Sub
 
     <Fact>
@@ -240,6 +252,31 @@ Public Class MessenTests
         Assert.Equal({"10.05", "20.09", "A-1", "Meier", ""}, {Teil1(2), Teil1(5), Teil1(6), Teil1(7), Teil1(8)})
         Dim Teil2 = Zeilen(3).Split(S)
         Assert.Equal({"9.98", "19.97"}, {Teil2(2), Teil2(5)})
+    End Sub
+
+    ''' <summary>
+    ''' The measuring form's single-value chart shows the last AnzTeilungen values; in the one-sided
+    ''' layout a value on the upper limit lies on the upper limit line.
+    ''' </summary>
+    <Fact>
+    Public Sub EinzelwertgrafikZeigtDieLetztenTeilungen()
+        InitSprachDLL(0)
+        ReDim MIni(1, 28)
+        MIni(1, 6) = "2"
+        AllgAnzSTP = 1
+        Mulitanzeige = False
+        ReDim DateiEinzelwerte(1, 25)
+        For k = 1 To 25
+            DateiEinzelwerte(1, k).Tag = TagMessungGUT
+            DateiEinzelwerte(1, k).IstWert = 10.1F
+        Next
+        Using Bild As New Drawing.Bitmap(300, 200), g = Drawing.Graphics.FromImage(Bild)
+            MKPicEWFormular(New PaintEventArgs(g, New Drawing.Rectangle(0, 0, 300, 200)), 1, 10, 10.1F, 10.0F, 20)
+            Assert.Equal(6, EWIndex(1).XIndex)
+            Assert.Equal(25, EWIndex(20).XIndex)
+            ' The upper limit line lies 80 % of the half height above the middle: y 22 at height 200.
+            Assert.Equal(Drawing.Color.DarkGreen.ToArgb(), Bild.GetPixel(EWIndex(20).XPos + DotRadius, 22).ToArgb())
+        End Using
     End Sub
 
     ''' <summary>
