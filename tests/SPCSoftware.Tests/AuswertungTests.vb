@@ -1,4 +1,4 @@
-' Jobs 17 to 21: the evaluations of the Auswerten menu over values stored as FormMessen stores a
+' The evaluations of the Auswerten menu over values stored as FormMessen stores a
 ' sample (ErweitereEinzelwerte per value, then EinzelwerteSpeichern), and the rules they rest on.
 Public Class AuswertungTests
 
@@ -93,7 +93,7 @@ Public Class AuswertungTests
         Return CBool(GetType(FormAuswEW).GetField("GrafikVorhanden", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Form))
     End Function
 
-    ' Job 17: FormAuswEW shows the chosen values of each characteristic; the attributive one without chart.
+    ' FormAuswEW shows the chosen values of each characteristic; the attributive one without chart.
     <Fact>
     Public Sub EinzelwerteZeigtTabelleJeMerkmal()
         PlanMitWertenAnlegen()
@@ -114,7 +114,7 @@ Public Class AuswertungTests
         Assert.False(GrafikVorhanden(Form))
     End Sub
 
-    ' Job 18: the control chart of the samples of order A100 (s chart, n = 5), cp and cpk with c4(5) = 0.94.
+    ' The control chart of the samples of order A100 (s chart, n = 5), cp and cpk with c4(5) = 0.94.
     <Fact>
     Public Sub RegelkarteRechnetStichprobenUndCpCpk()
         PlanMitWertenAnlegen()
@@ -182,7 +182,7 @@ Public Class AuswertungTests
         Assert.Equal(Erwartet, Enumerable.Range(1, 10).Select(Function(i) HisKlasse(1, i)).ToArray())
     End Sub
 
-    ' Job 19: the histogram classes of characteristic 1 over all values (10 classes of 0.02 from 9.90).
+    ' The histogram classes of characteristic 1 over all values (10 classes of 0.02 from 9.90).
     <Fact>
     Public Sub HistogrammZaehltKlassen()
         PlanMitWertenAnlegen()
@@ -201,7 +201,7 @@ Public Class AuswertungTests
         Assert.Equal(1, HisAusw(3).Ausschuss)
     End Sub
 
-    ' Job 20 and option KuOp001NoCP: one row per characteristic, the cp/cpk/cm/cmk columns hidden when set.
+    ' One row per characteristic; with option KuOp001NoCP the cp/cpk/cm/cmk columns are hidden.
     <Fact>
     Public Sub GesamtstatistikEineZeileJeMerkmal()
         PlanMitWertenAnlegen()
@@ -221,7 +221,7 @@ Public Class AuswertungTests
         KuOp001NoCP = False
     End Sub
 
-    ' Job 21: a print without "in Datei drucken" goes to the chosen printer, also after a print to a file.
+    ' A print without "in Datei drucken" goes to the chosen printer, also after a print to a file.
     <Fact>
     Public Sub DruckerWaehlenDrucktWiederAufDemDrucker()
         Dim Dokument As New Drawing.Printing.PrintDocument

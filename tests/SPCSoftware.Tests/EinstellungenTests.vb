@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-' Jobs 2 to 7 (language, codewords, customer data, descriptors, options, help) through the
+' Language, codewords, customer data, descriptors, options and help through the
 ' program's own menu handlers and forms, then the rules they rest on.
 Public Class EinstellungenTests
 
@@ -13,7 +13,7 @@ Public Class EinstellungenTests
         Return GetPrivINI(MeDirectoryPath & GlobalIni, Abschnitt, Schluessel, "")
     End Function
 
-    ' Job 2: each Sprache menu item switches the texts and stores its code; a restart reads it back.
+    ' Each Sprache menu item switches the texts and stores its code; a restart reads it back.
     <Fact>
     Public Sub SpracheWechselnUndNachNeustartBehalten()
         NeuerProgrammordner()
@@ -50,7 +50,7 @@ Public Class EinstellungenTests
         Assert.Equal("Sprache", Fenster.mnuSpracheITEM.Text)
     End Sub
 
-    ' Job 3: FormCodewort stores a new codeword only after the old one and a matching repeat.
+    ' FormCodewort stores a new codeword only after the old one and a matching repeat.
     <Fact>
     Public Sub CodewortAendern()
         NeuerProgrammordner()
@@ -79,7 +79,7 @@ Public Class EinstellungenTests
         Assert.Equal("0815", GlobalIniWert(GlobIni_Admin, GlobIni_Passwort1))
     End Sub
 
-    ' Job 4: FormKundendaten stores the customer data; the title and a restart show them.
+    ' FormKundendaten stores the customer data; the title and a restart show them.
     <Fact>
     Public Sub KundendatenBearbeitenUndImTitelSehen()
         NeuerProgrammordner()
@@ -103,7 +103,7 @@ Public Class EinstellungenTests
         Assert.Equal("Platz 7", GlobalIniWert(GlobIni_Kundendaten, GlobIni_Pruefplatz))
     End Sub
 
-    ' Job 5: a descriptor is created, edited and saved in FormMessinterfaceSelect, found again
+    ' A descriptor is created, edited and saved in FormMessinterfaceSelect, found again
     ' through FormAuswahlDiscriptor and chosen for the plan in FormAllgPPDaten.
     <Fact>
     Public Sub DescriptorAnlegenBearbeitenAuswaehlenUndFuerDenPruefplanNehmen()
@@ -156,7 +156,7 @@ Public Class EinstellungenTests
         Assert.Equal("?2", DiscriptorSendStr(2))
     End Sub
 
-    ' Job 6: "Cp Cm ausblenden" toggles KuOp001NoCP, stores it and keeps it over a restart.
+    ' "Cp Cm ausblenden" toggles KuOp001NoCP, stores it and keeps it over a restart.
     <Fact>
     Public Sub CpCmAusblendenUmschaltenUndBehalten()
         NeuerProgrammordner()
@@ -175,7 +175,7 @@ Public Class EinstellungenTests
         Assert.False(KuOp001NoCP)
     End Sub
 
-    ' Job 7: the help forms fill themselves in the current language.
+    ' The help forms fill themselves in the current language.
     <Fact>
     Public Sub HilfeFormulare()
         NeuerProgrammordner()

@@ -1,6 +1,6 @@
 Imports System.Windows.Forms
 
-' Job 15: measuring in demo mode with the keyboard, then the rules it rests on.
+' Measuring in demo mode with the keyboard, then the rules it rests on.
 Public Class MessenTests
 
     ''' <summary>

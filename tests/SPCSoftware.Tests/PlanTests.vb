@@ -1,6 +1,6 @@
 Imports System.Reflection
 
-' Jobs 8 to 14 (inspection plans) through the program's forms and modules, as the menu handlers of
+' The inspection plan menus through the program's forms and modules, as the menu handlers of
 ' MDIParent1 join them; the steps behind an InputBox, MsgBox or FolderBrowserDialog are taken as the
 ' handler takes them. Then the rules these jobs rest on.
 Public Class PlanTests
@@ -42,7 +42,7 @@ Public Class PlanTests
         Return Ziel.GetType().GetField(Name, BindingFlags.NonPublic Or BindingFlags.Instance)
     End Function
 
-    ' Job 8: mnuProjektneuITEM_Click after the name is typed in.
+    ' mnuProjektneuITEM_Click after the name is typed in.
     <Fact>
     Public Sub NeuerPruefplanWirdAktuellUndKommtInDieKurzwahl()
         Dim Fenster = Programm()
@@ -76,7 +76,7 @@ Public Class PlanTests
         Assert.Contains("Welle", Kopfdatenaktuallisieren())
     End Sub
 
-    ' Job 9: the four edit forms on the current plan.
+    ' The four edit forms on the current plan.
     <Fact>
     Public Sub PruefplandatenBearbeiten()
         Programm()
@@ -119,7 +119,7 @@ Public Class PlanTests
         Assert.Equal("2", MIni(2, 2))
     End Sub
 
-    ' Job 10: the display menu items open the same forms with nurLesen.
+    ' The display menu items open the same forms with nurLesen.
     <Fact>
     Public Sub PruefplandatenNurLesen()
         Programm()
@@ -144,7 +144,7 @@ Public Class PlanTests
         Assert.True(Bearbeiten.TxtBenennung.Enabled)
     End Sub
 
-    ' Job 11: mnuLoeStat_Click after Yes.
+    ' mnuLoeStat_Click after Yes.
     <Fact>
     Public Sub StatistikdatenLoeschen()
         Programm()
@@ -167,7 +167,7 @@ Public Class PlanTests
         Assert.True(IO.File.Exists(Ini("Welle")))
     End Sub
 
-    ' Job 12: mnuPPAuswaehlenITEM_Click (Tag 1: no deleting) and choosing a plan from the list.
+    ' mnuPPAuswaehlenITEM_Click (Tag 1: no deleting) and choosing a plan from the list.
     <Fact>
     Public Sub PruefplanAuswaehlen()
         Dim Fenster = Programm()
@@ -191,7 +191,7 @@ Public Class PlanTests
         Assert.Contains("Bolzen", Kopfdatenaktuallisieren())
     End Sub
 
-    ' Job 13: the plan lists of both forms, the export laid out and imported into another program folder.
+    ' The plan lists of both forms, the export laid out and imported into another program folder.
     <Fact>
     Public Sub PruefplanExportierenUndImportieren()
         Programm()
@@ -236,7 +236,7 @@ Public Class PlanTests
         IO.Directory.Delete(Ziel, True)
     End Sub
 
-    ' Job 14: a click on a quick-select button makes its plan current; the bar is rebuilt on every
+    ' A click on a quick-select button makes its plan current; the bar is rebuilt on every
     ' AktuPPDaten, so a deleted plan leaves no button behind and none is doubled.
     <Fact>
     Public Sub KurzwahlKlickUndNeuAufbau()

@@ -1,4 +1,4 @@
-' Job 1: what MDIParent1_Load runs behind the licence check, in a fresh program folder.
+' What MDIParent1_Load runs behind the licence check, in a fresh program folder.
 Public Class StartTests
 
     <Fact>
