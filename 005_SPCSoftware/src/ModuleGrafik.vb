@@ -116,8 +116,8 @@ Module ModuleGrafik
 		strTextAo = "Ao"
 		strTextAu = "Au"
 		With lngDLL
-			strTextAo = .loadtext(2111)
-			strTextAu = .loadtext(2112)
+			strTextAo = .loadtext(2112)
+			strTextAu = .loadtext(2111)
 		End With
 		' The dot fills 80 % of the spacing so neighbouring dots do not touch.
 		DotDurchmesser = BFaktor * 0.8
@@ -130,14 +130,14 @@ Module ModuleGrafik
 
 		e.Graphics.DrawLine(Farbe_Pen_Schwarz, EtiketteTextwidth, AchseUTx, EtiketteTextwidth, MaxX - AchseUTy)
 		e.Graphics.DrawLine(Farbe_Pen_Rot, EtiketteTextwidth, OTOTitemStoY, MaxY, OTOTitemStoY)
-		e.Graphics.DrawString(strTextAu, drawFont, drawBrush, YAchseX, OTOTitemStoY - drawSize.Height / 2)
+		e.Graphics.DrawString(strTextAo, drawFont, drawBrush, YAchseX, OTOTitemStoY - drawSize.Height / 2)
 
 		' MIni(MNr, 6) = 1 selects the two-sided layout with a middle axis and both limit lines.
 		' Otherwise only the lower line carries the ticks.
 		If Module_Merkmal.MIni(MNr, 6) = 1 Then
 			e.Graphics.DrawLine(Farbe_Pen_Schwarz, EtiketteTextwidth, BildAchseO, MaxY, BildAchseO)
 			e.Graphics.DrawLine(Farbe_Pen_Rot, EtiketteTextwidth, OTUTitemStoY, MaxY, OTUTitemStoY)
-			e.Graphics.DrawString(strTextAo, drawFont, drawBrush, YAchseX, OTUTitemStoY - drawSize.Height / 2)
+			e.Graphics.DrawString(strTextAu, drawFont, drawBrush, YAchseX, OTUTitemStoY - drawSize.Height / 2)
 
 			For k = 1 To AnzTeilungEW
 				e.Graphics.DrawLine(Farbe_Pen_Schwarz, YAchse + CInt(k * BFaktor), BildAchseO - YEinteilung, YAchse + CInt(k * BFaktor), BildAchseO + YEinteilung)
