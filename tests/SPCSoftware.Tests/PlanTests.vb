@@ -106,6 +106,11 @@ Public Class PlanTests
         Merkmal.RadioButtonattributivJa.Checked = True
         Aufrufen(Merkmal, "CmdMinus_Click", Merkmal, Leer)
         Assert.Equal("Durchmesser", Merkmal.TxtBenennung.Text)
+        ' A nominal that is not a number falls back to the default when the field is left, so
+        ' the whole row is written.
+        Merkmal.TxtNennmass.Text = "abc"
+        Aufrufen(Merkmal, "TxtNennmass_LostFocus", Merkmal.TxtNennmass, Leer)
+        Merkmal.TxtOffset.Text = "0.5"
         Aufrufen(Merkmal, "CmdUebernahme_Click", Merkmal, Leer)
 
         GetAllgStatDaten()
@@ -115,6 +120,7 @@ Public Class PlanTests
         Assert.Equal("Pruefbericht", PFText(1))
         Assert.Equal("Durchmesser", MIni(1, 3))
         Assert.Equal(0.14, Val(MIni(1, 9)), 6)
+        Assert.Equal({10.0, 0.5}, {Val(MIni(1, 4)), Val(MIni(1, 28))})
         Assert.Equal("Pruefung", MIni(2, 3))
         Assert.Equal("2", MIni(2, 2))
     End Sub
