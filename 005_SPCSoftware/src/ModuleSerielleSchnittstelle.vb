@@ -86,7 +86,7 @@ Module ModuleSerielleSchnittstelle
 
                 Try
                     MDIParent1.SerialPort1.Open()
-                    ret = True
+                    InitSeriellPort = True
                 Catch ex As Exception
                     ' An open failure is only reported, not rethrown, so the port stays closed.
                     ' With COMPort 3 the message starts "COM3: " and the hint follows on a second
@@ -95,7 +95,6 @@ Module ModuleSerielleSchnittstelle
                 End Try
             End If
         End If
-        InitSeriellPort = ret
     End Function
 
 End Module
