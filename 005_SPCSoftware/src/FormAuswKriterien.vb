@@ -299,8 +299,8 @@ Public Class FormAuswKriterien
         cpvar = Val(MIni(MNr, 4))
 
         ' Factor tables indexed by the subgroup size MIni(MNr, 26), where indices 0 and 1 hold
-        ' 0. A2 reaches size 24 and the others size 25.
-        Dim RChart_A2() As Object = {0, 0, 1.88, 1.023, 0.729, 0.577, 0.483, 0.419, 0.373, 0.337, 0.308, 0.285, 0.266, 0.249, 0.235, 0.223, 0.212, 0.203, 0.194, 0.18, 0.173, 0.167, 0.162, 0.157, 0.153}
+        ' 0. Every table reaches size 25.
+        Dim RChart_A2() As Object = {0, 0, 1.88, 1.023, 0.729, 0.577, 0.483, 0.419, 0.373, 0.337, 0.308, 0.285, 0.266, 0.249, 0.235, 0.223, 0.212, 0.203, 0.194, 0.187, 0.18, 0.173, 0.167, 0.162, 0.157, 0.153}
         Dim RChart_A3() As Object = {0, 0, 2.659, 1.954, 1.628, 1.427, 1.287, 1.182, 1.099, 1.032, 0.975, 0.927, 0.886, 0.85, 0.817, 0.789, 0.763, 0.739, 0.718, 0.698, 0.68, 0.663, 0.647, 0.633, 0.619, 0.606}
         Dim RChart_B3() As Object = {0, 0, 0, 0, 0, 0, 0.03, 0.118, 0.185, 0.239, 0.284, 0.321, 0.354, 0.382, 0.406, 0.428, 0.448, 0.466, 0.482, 0.497, 0.51, 0.523, 0.534, 0.545, 0.555, 0.565}
         Dim RChart_B4() As Object = {0, 0, 3.267, 2.568, 2.266, 2.089, 1.97, 1.882, 1.815, 1.761, 1.716, 1.679, 1.646, 1.618, 1.594, 1.572, 1.552, 1.534, 1.518, 1.503, 1.49, 1.477, 1.466, 1.455, 1.445, 1.435}
@@ -498,7 +498,7 @@ Public Class FormAuswKriterien
             If HisAusw(MNr).NGesamt > 1 Then
                 On Error Resume Next
                 HisAusw(MNr).sqabw = Math.Sqrt((HisAusw(MNr).sumxq - (HisAusw(MNr).qsumx / HisAusw(MNr).NGesamt)) / (HisAusw(MNr).NGesamt - 1))
-                If HisAusw(MNr).sqabw <= 0 Then
+                If HisAusw(MNr).sqabw <= 0 Or Single.IsNaN(HisAusw(MNr).sqabw) Then
                     HisAusw(MNr).sqabw = 0.0000001
                 End If
             Else

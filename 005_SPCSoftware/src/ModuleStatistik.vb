@@ -123,7 +123,7 @@ Module ModuleStatistik
     ''' </summary>
     Public Sub Statistikberechnen(ByVal MNr As Integer, ByVal attributiv As Boolean, Istwert As Single, Tag As String)
 
-        Dim t(24) As Object
+        Dim t(25) As Object
         Dim d2(25) As Object
         Dim D3(25) As Object
         Dim D4(25) As Object
@@ -143,7 +143,7 @@ Module ModuleStatistik
 
         ' These factor tables are indexed by the sample size MIni(MNr, 26), with zeros at 0 and 1.
         ' They are written with a decimal comma and turned into numbers below, so the result is
-        ' the same under every culture. t holds entries up to 24, the others up to 25.
+        ' the same under every culture. Each holds entries up to 25.
         t(0) = "0"
         t(1) = "0"
         t(2) = "1,88"
@@ -163,12 +163,13 @@ Module ModuleStatistik
         t(16) = "0,212"
         t(17) = "0,203"
         t(18) = "0,194"
-        t(19) = "0,18"
-        t(20) = "0,173"
-        t(21) = "0,167"
-        t(22) = "0,162"
-        t(23) = "0,157"
-        t(24) = "0,153"
+        t(19) = "0,187"
+        t(20) = "0,18"
+        t(21) = "0,173"
+        t(22) = "0,167"
+        t(23) = "0,162"
+        t(24) = "0,157"
+        t(25) = "0,153"
         d2(0) = "0"
         d2(1) = "0"
         d2(2) = "2,659"
@@ -548,7 +549,7 @@ Or RKSTP(MNr, RK(MNr).AktSTPNr).xq < Val(MIni(MNr, 10)) Then
             On Error Resume Next
             His(MNr).sqabw = System.Math.Sqrt((His(MNr).sumxq - His(MNr).qsumx / His(MNr).NGesamt) / (His(MNr).NGesamt - 1))
             'verhindert eine nullDivision von 0. vor langjahren
-            If His(MNr).sqabw <= 0 Then
+            If His(MNr).sqabw <= 0 Or Single.IsNaN(His(MNr).sqabw) Then
                 His(MNr).sqabw = 0.0000001
             End If
         Else

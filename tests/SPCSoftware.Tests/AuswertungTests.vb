@@ -293,6 +293,19 @@ Public Class AuswertungTests
         Assert.Equal(0.007 + 0.577 * 0.06, RKAusw(1).OEGx, 4)
         Assert.Equal(0.007, HisAusw(1).Mittelwert, 5)
         Assert.Equal(0.04 - -0.03, HisAusw(1).max - HisAusw(1).min, 5)
+        ' Equal values: rounding must not turn the zero spread into NaN; Cm is capped at 9999.
+        ReDim RKAusw(49) : ReDim RKSTPAusw(49, 2) : ReDim HisAusw(49)
+        For i = 1 To 5
+            Kriterien.StatistikberechnenAusw(1, False, 10.001F, Beginn, Beginn, TagMessungGUT.ToString())
+        Next
+        Assert.Equal(9999.0F, HisAusw(1).cm)
+        ' Samples of 20 parts: A2(20) = 0.180.
+        MIni(1, 26) = "20"
+        ReDim RKAusw(49) : ReDim RKSTPAusw(49, 2)
+        For i = 1 To 20
+            Kriterien.StatistikberechnenAusw(1, False, If(i = 1, 10.05F, 10.0F), Beginn, Beginn, TagMessungGUT.ToString())
+        Next
+        Assert.Equal(0.0025 + 0.18 * 0.05, RKAusw(1).OEGx, 4)
     End Sub
 
     <Fact>

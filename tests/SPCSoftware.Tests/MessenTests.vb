@@ -300,6 +300,19 @@ Public Class MessenTests
         ' The measuring form's chart text shows EG R and the R limit without the nominal.
         FStr = "###0.00"
         Assert.Contains(lngDLL.loadtext(1732) & ": 0.17", AnzeigeRKDaten(1, 1))
+        ' Samples of 20 parts take A2(20) = 0.180.
+        MIni(1, 26) = 20
+        ReDim RK(0 To 49)
+        For i = 1 To 20
+            Statistikberechnen(1, False, If(i = 1, 10.05F, 10.0F), "1")
+        Next
+        Assert.Equal(10.0025 + 0.18 * 0.05, RK(1).OEGx, 4)
+        ' Equal values: rounding must not turn the zero spread into NaN; Cm is capped at 9999.
+        ReDim His(0 To 49)
+        For i = 1 To 5
+            Statistikberechnen(1, False, 0.001F, "1")
+        Next
+        Assert.Equal(9999.0F, His(1).cm)
     End Sub
 
 End Class
